@@ -1,0 +1,49 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmSetDateTime
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.btnSetSystemDateTime = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'btnSetSystemDateTime
+        '
+        Me.btnSetSystemDateTime.Location = New System.Drawing.Point(63, 75)
+        Me.btnSetSystemDateTime.Name = "btnSetSystemDateTime"
+        Me.btnSetSystemDateTime.Size = New System.Drawing.Size(133, 31)
+        Me.btnSetSystemDateTime.TabIndex = 0
+        Me.btnSetSystemDateTime.Text = "Set System Date Time"
+        Me.btnSetSystemDateTime.UseVisualStyleBackColor = True
+        '
+        'FrmSetDateTime
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(292, 266)
+        Me.Controls.Add(Me.btnSetSystemDateTime)
+        Me.Name = "FrmSetDateTime"
+        Me.Text = "FrmSetDateTime"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents btnSetSystemDateTime As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,61 @@
+Partial Class frmQuestion
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lD As System.Windows.Forms.Label
+    Friend WithEvents lB As System.Windows.Forms.Label
+    Friend WithEvents rtfQuestion As System.Windows.Forms.RichTextBox
+    Friend WithEvents lQ As System.Windows.Forms.Label
+    Friend WithEvents lBackslash As System.Windows.Forms.Label
+    Friend WithEvents lblQuestionTotalCount As System.Windows.Forms.Label
+    Friend WithEvents lblQuestionCount As System.Windows.Forms.Label
+    Friend WithEvents rtfAnswer4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtfAnswer2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtfAnswer3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents lC As System.Windows.Forms.Label
+    Friend WithEvents rtfAnswer1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents lA As System.Windows.Forms.Label
+    Friend WithEvents optgrpAnswer As DradeTro.OptionGroup
+    Friend WithEvents rdbD As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbC As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbB As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbA As System.Windows.Forms.RadioButton
+    Friend WithEvents btnLast As System.Windows.Forms.Button
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents btnPrevious As System.Windows.Forms.Button
+    Friend WithEvents btnFirst As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmbTopic As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSubject As System.Windows.Forms.ComboBox
+    Friend WithEvents lTopic As System.Windows.Forms.Label
+    Friend WithEvents lSubject As System.Windows.Forms.Label
+    Friend WithEvents txt_jkuh As System.Windows.Forms.TextBox
+    Friend WithEvents grpAction As System.Windows.Forms.GroupBox
+    Friend WithEvents chkIsDemo As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbMarks As System.Windows.Forms.TextBox
+
+    Friend WithEvents lMarks As System.Windows.Forms.Label
+    Friend WithEvents chkIsEnable As System.Windows.Forms.CheckBox
+    Friend WithEvents btnEdit As System.Windows.Forms.Button
+    Friend WithEvents btnExplanation As System.Windows.Forms.Button
+    Friend WithEvents btnAddNew As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnRemove As System.Windows.Forms.Button
+    Friend WithEvents chkIsNumeric As System.Windows.Forms.CheckBox
+    Friend WithEvents grpMarks As System.Windows.Forms.GroupBox
+    Friend WithEvents cmbMarkTypes As System.Windows.Forms.ComboBox
+    Friend WithEvents grpMode As GroupBox
+    Friend WithEvents rdbNumeric As RadioButton
+    Friend WithEvents rdbAll As RadioButton
+    Friend WithEvents rdbDemo As RadioButton
+    Friend WithEvents rdbNotEnabled As RadioButton
+    Friend WithEvents rdbEnable As RadioButton
+    Friend WithEvents Label8 As Label
+    Friend WithEvents lnkEnabledBy As LinkLabel
+    Friend WithEvents lAddedby As Label
+    Friend WithEvents lnkAddedBy As LinkLabel
+    Friend WithEvents pnlNumericAnswer As Panel
+    Friend WithEvents btnMoveRight As Button
+    Friend WithEvents btnMoveLeft As Button
+    Friend WithEvents bks As Button
+End Class
