@@ -288,4 +288,85 @@ Module common
             Return False
         End If
     End Function
+
+    Public Sub RemoveAttributes(ByRef nodes As HtmlNodeCollection, ByVal htmlpath As String, ByVal imagepath As String, ByVal strFileName As String, ByRef imgNo As Integer)
+        ' Walks the tree recursively, leaving text and style nodes untouched. The attribute list
+        ' is snapshotted first so the loop can run over a fixed count while n tracks the live
+        ' position. For example, [class, align, lang] removes class at 0 (n stays 0), keeps align
+        ' (n becomes 1), then removes lang at 1, leaving [align].
+        For i As Integer = 0 To nodes.Count - 1
+            If nodes(i).Name <> "img" And nodes(i).Name <> "#text" And nodes(i).Name.ToLower <> "style" Then
+                Dim original As HtmlAttributeCollection = nodes(i).Clone.Attributes
+                Dim count As Integer = original.Count
+                Dim n As Integer = 0
+                For j As Integer = 0 To count - 1
+                    If original(j).Name.ToLower <> "align" And original(j).Name.ToLower <> "style" Then
+                        nodes(i).Attributes.RemoveAt(n)
+                        n = n - 1
+                    End If
+                    n = n + 1
+                Next
+            ElseIf nodes(i).Name = "img" Then
+                nodes(i).Attributes.Remove("width")
+                nodes(i).Attributes.Remove("height")
+                Dim original As HtmlAttributeCollection = nodes(i).Clone.Attributes
+                Dim count As Integer = original.Count
+                Dim n As Integer = 0
+                For j As Integer = 0 To count - 1
+                    ' An img keeps only align, style and src.
+                    If original(j).Name.ToLower <> "align" And original(j).Name.ToLower <> "style" And original(j).Name.ToLower <> "src" Then
+                        nodes(i).Attributes.RemoveAt(n)
+                        n = n - 1
+                    End If
+                    n = n + 1
+                Next
+
+                'Copy images from html folder to image folder
+                Dim imgName As String = ""
+                For k As Integer = 0 To nodes(i).Attributes.Count - 1
+                    If nodes(i).Attributes(k).Name = "src" Then
+                        imgName = nodes(i).Attributes(k).Value
+                        ' Expects src as "folder/name.ext". For example, "x_files/image001.png"
+                        ' gives "png". A src with no "/" or no "." throws here.
+                        Dim imageFileName As String = imgName.Split("/"c)(1).Split("."c)(1)
+                        ' If the file is not under htmlpath, src is left as it was and nothing is
+                        ' uploaded.
+                        If File.Exists(htmlpath & "\\" & imgName) Then
+                            'Copy images to new location and Delete from temp image folder
+                            Dim data As Byte() = Nothing
+                            Using filestream As New FileStream(htmlpath & "\\" & imgName, FileMode.Open, FileAccess.Read)
+                                data = New Byte(CInt(filestream.Length) - 1) {}
+                                filestream.Read(data, 0, CInt(filestream.Length))
+                            End Using
+
+                            Dim pathString As String = imagepath
+
+                            If Not System.IO.Directory.Exists(pathString) Then
+                                System.IO.Directory.CreateDirectory(pathString)
+                            End If
+
+                            imgNo = imgNo + 1
+                            ' There is no separator before imgNo. For example, strFileName
+                            ' "Tech_E_5_1_2_9" with imgNo 3 gives "Tech_E_5_1_2_93.png".
+                            Dim ImageFilepath As String = pathString & "\\" & strFileName & imgNo & "." & imageFileName
+                            Dim ms As New MemoryStream(data)
+                            Dim objAdmin As New VelriNix.WebService_Pagination
+                            ' The upload path and the rewritten src on the next lines are built
+                            ' the same way, so the saved HTML points at the uploaded copy.
+                            objAdmin.UploadImage(data, "/Images/" & common.collegeStreamShortName & "/" & strFileName & imgNo & "." & imageFileName)
+                            Dim fs As FileStream = New FileStream(ImageFilepath, FileMode.Create)
+                            ms.WriteTo(fs)
+                            ms.Close()
+                            fs.Close()
+                            nodes(i).Attributes(k).Value = "/Images/" & common.collegeStreamShortName & "/" & strFileName & imgNo & "." & imageFileName
+                        End If
+                    End If
+                Next
+            End If
+            ' Children are cleaned after the node itself.
+            If nodes(i).HasChildNodes Then
+                RemoveAttributes(nodes(i).ChildNodes, htmlpath, imagepath, strFileName, imgNo)
+            End If
+        Next
+    End Sub
 End Module

@@ -169,7 +169,7 @@ Public Class frmLogin
     End Sub
 
     Private Sub login_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If common.intlogin = 0 Then
+        If common.intlogin = 0 And e.CloseReason <> CloseReason.ApplicationExitCall Then
             Application.Exit()
         End If
     End Sub

@@ -993,4 +993,184 @@ Namespace VelriNix
             End Get
         End Property
     End Class
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub DeleteQuestionCompletedEventHandler(ByVal sender As Object, ByVal e As DeleteQuestionCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetExplanationByID51CompletedEventHandler(ByVal sender As Object, ByVal e As GetExplanationByID51CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub InsertQuestionCompletedEventHandler(ByVal sender As Object, ByVal e As InsertQuestionCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub InsertQuestionV2CompletedEventHandler(ByVal sender As Object, ByVal e As InsertQuestionV2CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UpdateHtmlContentCompletedEventHandler(ByVal sender As Object, ByVal e As UpdateHtmlContentCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UpdateQuestionCompletedEventHandler(ByVal sender As Object, ByVal e As UpdateQuestionCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllAddEditQuestionsByGroupID51CountCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllAddEditQuestionsByGroupID51CountCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllAddEditQuestionsByGroupID51CompletedEventHandler(ByVal sender As Object, ByVal e As GetAllAddEditQuestionsByGroupID51CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetMarksListCompletedEventHandler(ByVal sender As Object, ByVal e As GetMarksListCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UpdateHTMLQuestionCompletedEventHandler(ByVal sender As Object, ByVal e As UpdateHTMLQuestionCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub checkExplnInsertOrNotCompletedEventHandler(ByVal sender As Object, ByVal e As checkExplnInsertOrNotCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UpdateExplanationCompletedEventHandler(ByVal sender As Object, ByVal e As UpdateExplanationCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UpdateHTMLExplanationCompletedEventHandler(ByVal sender As Object, ByVal e As UpdateHTMLExplanationCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub InsertUpdateSummaryV2CompletedEventHandler(ByVal sender As Object, ByVal e As InsertUpdateSummaryV2CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetSummaryByID51CompletedEventHandler(ByVal sender As Object, ByVal e As GetSummaryByID51CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UpdateSummaryCompletedEventHandler(ByVal sender As Object, ByVal e As UpdateSummaryCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub InsertQuestionsCompletedEventHandler(ByVal sender As Object, ByVal e As InsertQuestionsCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllTopicsBySubjectAndGroupID51CompletedEventHandler(ByVal sender As Object, ByVal e As GetAllTopicsBySubjectAndGroupID51CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllSubjectsByGroupID51CompletedEventHandler(ByVal sender As Object, ByVal e As GetAllSubjectsByGroupID51CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub InsertSubjectCompletedEventHandler(ByVal sender As Object, ByVal e As InsertSubjectCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UpdateSubjectCompletedEventHandler(ByVal sender As Object, ByVal e As UpdateSubjectCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub DeleteSubjectCompletedEventHandler(ByVal sender As Object, ByVal e As DeleteSubjectCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllVelriNixSubjectsCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllVelriNixSubjectsCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub InsertFileInfoCompletedEventHandler(ByVal sender As Object, ByVal e As InsertFileInfoCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UploadImageCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UpdateUsageCompletedEventHandler(ByVal sender As Object, ByVal e As UpdateUsageCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllStreamUnderCollegeRegisteredByIDCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllStreamUnderCollegeRegisteredByIDCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllState51CompletedEventHandler(ByVal sender As Object, ByVal e As GetAllState51CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllCityByStateIDsCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllCityByStateIDsCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetUniversalDateTimeCompletedEventHandler(ByVal sender As Object, ByVal e As GetUniversalDateTimeCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllTopicsByGroupID51CompletedEventHandler(ByVal sender As Object, ByVal e As GetAllTopicsByGroupID51CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UpdateTopicCompletedEventHandler(ByVal sender As Object, ByVal e As UpdateTopicCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub DeleteTopic51CompletedEventHandler(ByVal sender As Object, ByVal e As DeleteTopic51CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub InsertTopicCompletedEventHandler(ByVal sender As Object, ByVal e As InsertTopicCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub DeleteTopicCompletedEventHandler(ByVal sender As Object, ByVal e As DeleteTopicCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllTopicsByCollegeIDCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllTopicsByCollegeIDCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllTopicsByGroupIDCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllTopicsByGroupIDCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetUserDetails7CompletedEventHandler(ByVal sender As Object, ByVal e As GetUserDetails7CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetQuestionForTestCompletedEventHandler(ByVal sender As Object, ByVal e As GetQuestionForTestCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetQuestionByIDCompletedEventHandler(ByVal sender As Object, ByVal e As GetQuestionByIDCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub InsertTAAppErrorCompletedEventHandler(ByVal sender As Object, ByVal e As InsertTAAppErrorCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetEntityCompletedEventHandler(ByVal sender As Object, ByVal e As GetEntityCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllQuestionDoubtsByUserIDCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllQuestionDoubtsByUserIDCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetAllQuestionDoubtsStatusCompletedEventHandler(ByVal sender As Object, ByVal e As GetAllQuestionDoubtsStatusCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SaveTACommentsCompletedEventHandler(ByVal sender As Object, ByVal e As SaveTACommentsCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub InsertStatusCompletedEventHandler(ByVal sender As Object, ByVal e As InsertStatusCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class SaveTACommentsCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+        Private results() As Object
+
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+
+        Public ReadOnly Property Result() As Long
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Long)
+            End Get
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class InsertStatusCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+        Private results() As Object
+
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+
+        Public ReadOnly Property Result() As Long
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Long)
+            End Get
+        End Property
+    End Class
+
 End Namespace
