@@ -88,7 +88,6 @@ Public Class DradeTroMDI
             child.FormBorderStyle = Windows.Forms.FormBorderStyle.None
             child.TopLevel = False
             child.Parent = SplitContainer.Panel1
-            child.MdiParent = Me
             ' This Add is what leaves the screen at Panel1 index 0, where the resize handler and
             ' later menu clicks expect it.
             SplitContainer.Panel1.Controls.Add(child)
@@ -141,7 +140,6 @@ Public Class DradeTroMDI
             child.FormBorderStyle = Windows.Forms.FormBorderStyle.None
             child.TopLevel = False
             child.Parent = SplitContainer.Panel1
-            child.MdiParent = Me
             child.Show()
             Me.Text = GetHeaderText("Add & Edit Subject")
             SplitContainer.Panel1.Controls.Add(child)
@@ -164,7 +162,6 @@ Public Class DradeTroMDI
             child.FormBorderStyle = Windows.Forms.FormBorderStyle.None
             child.TopLevel = False
             child.Parent = SplitContainer.Panel1
-            child.MdiParent = Me
             child.Show()
             Me.Text = GetHeaderText("Add & Edit Topic")
             SplitContainer.Panel1.Controls.Add(child)
@@ -189,7 +186,6 @@ Public Class DradeTroMDI
             child.FormBorderStyle = Windows.Forms.FormBorderStyle.None
             child.TopLevel = False
             child.Parent = SplitContainer.Panel1
-            child.MdiParent = Me
             child.Show()
             Me.Text = GetHeaderText("Add & Edit Questions")
             SplitContainer.Panel1.Controls.Add(child)
@@ -264,7 +260,6 @@ Public Class DradeTroMDI
             child.FormBorderStyle = Windows.Forms.FormBorderStyle.None
             child.TopLevel = False
             child.Parent = SplitContainer.Panel1
-            child.MdiParent = Me
             ' This is the text after GetModifiedString, not the raw group name, which is kept in
             ' ToolTipText.
             pGroupName = tsi.Text
@@ -333,6 +328,9 @@ Public Class DradeTroMDI
                     If Not (Convert.ToInt32(pdtGroups.Rows(i)("IsDefaultGroup")) = 2 And userTypeID > 0 And userTypeID < 5) Then msAddRemove.Items.Add(itemGroup)
                 Next i
             End If
+            ' Mono's MenuStrip does not grow with its vertical stack, so its height is set to hold every item.
+            msAddRemove.AutoSize = False
+            msAddRemove.Height = msAddRemove.Items.Cast(Of ToolStripItem).Sum(Function(t) t.Height + t.Margin.Vertical) + msAddRemove.Padding.Vertical
         Catch ex As Exception
 
         End Try
@@ -385,7 +383,6 @@ Public Class DradeTroMDI
             child.FormBorderStyle = Windows.Forms.FormBorderStyle.None
             child.TopLevel = False
             child.Parent = SplitContainer.Panel1
-            child.MdiParent = Me
             child.Show()
             Me.Text = GetHeaderText("Add & Edit Summary")
             SplitContainer.Panel1.Controls.Add(child)

@@ -104,7 +104,7 @@ Partial Class frmQuestion
         '
         Me.GroupBox2.Location = New System.Drawing.Point(5, 0)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(690, 70)
+        Me.GroupBox2.Size = New System.Drawing.Size(640, 70)
         Me.GroupBox2.Text = ""
         Me.Controls.Add(Me.GroupBox2)
         '
@@ -152,7 +152,7 @@ Partial Class frmQuestion
         '
         Me.cmbTopic.Location = New System.Drawing.Point(385, 40)
         Me.cmbTopic.Name = "cmbTopic"
-        Me.cmbTopic.Size = New System.Drawing.Size(295, 21)
+        Me.cmbTopic.Size = New System.Drawing.Size(245, 21)
         Me.cmbTopic.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.GroupBox2.Controls.Add(Me.cmbTopic)
         '
@@ -160,7 +160,7 @@ Partial Class frmQuestion
         '
         Me.grpQuestionNo.Location = New System.Drawing.Point(5, 72)
         Me.grpQuestionNo.Name = "grpQuestionNo"
-        Me.grpQuestionNo.Size = New System.Drawing.Size(690, 45)
+        Me.grpQuestionNo.Size = New System.Drawing.Size(640, 45)
         Me.grpQuestionNo.Text = ""
         Me.Controls.Add(Me.grpQuestionNo)
         '
@@ -256,7 +256,7 @@ Partial Class frmQuestion
         '
         Me.pnlMain.Location = New System.Drawing.Point(5, 120)
         Me.pnlMain.Name = "pnlMain"
-        Me.pnlMain.Size = New System.Drawing.Size(480, 495)
+        Me.pnlMain.Size = New System.Drawing.Size(440, 495)
         Me.pnlMain.AutoScroll = True
         Me.pnlMain.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Controls.Add(Me.pnlMain)
@@ -280,7 +280,7 @@ Partial Class frmQuestion
         '
         Me.rtfParagraph.Location = New System.Drawing.Point(5, 25)
         Me.rtfParagraph.Name = "rtfParagraph"
-        Me.rtfParagraph.Size = New System.Drawing.Size(440, 60)
+        Me.rtfParagraph.Size = New System.Drawing.Size(410, 60)
         Me.rtfParagraph.ReadOnly = True
         Me.pnlMain.Controls.Add(Me.rtfParagraph)
         '
@@ -296,7 +296,7 @@ Partial Class frmQuestion
         '
         Me.rtfQuestion.Location = New System.Drawing.Point(25, 90)
         Me.rtfQuestion.Name = "rtfQuestion"
-        Me.rtfQuestion.Size = New System.Drawing.Size(420, 70)
+        Me.rtfQuestion.Size = New System.Drawing.Size(390, 70)
         Me.rtfQuestion.ReadOnly = True
         Me.pnlMain.Controls.Add(Me.rtfQuestion)
         '
@@ -304,7 +304,7 @@ Partial Class frmQuestion
         '
         Me.pnlAllOptions.Location = New System.Drawing.Point(5, 165)
         Me.pnlAllOptions.Name = "pnlAllOptions"
-        Me.pnlAllOptions.Size = New System.Drawing.Size(440, 225)
+        Me.pnlAllOptions.Size = New System.Drawing.Size(410, 225)
         Me.pnlMain.Controls.Add(Me.pnlAllOptions)
         '
         'lA
@@ -319,7 +319,7 @@ Partial Class frmQuestion
         '
         Me.rtfAnswer1.Location = New System.Drawing.Point(20, 0)
         Me.rtfAnswer1.Name = "rtfAnswer1"
-        Me.rtfAnswer1.Size = New System.Drawing.Size(420, 40)
+        Me.rtfAnswer1.Size = New System.Drawing.Size(390, 40)
         Me.rtfAnswer1.ReadOnly = True
         Me.pnlAllOptions.Controls.Add(Me.rtfAnswer1)
         '
@@ -335,7 +335,7 @@ Partial Class frmQuestion
         '
         Me.rtfAnswer2.Location = New System.Drawing.Point(20, 45)
         Me.rtfAnswer2.Name = "rtfAnswer2"
-        Me.rtfAnswer2.Size = New System.Drawing.Size(420, 40)
+        Me.rtfAnswer2.Size = New System.Drawing.Size(390, 40)
         Me.rtfAnswer2.ReadOnly = True
         Me.pnlAllOptions.Controls.Add(Me.rtfAnswer2)
         '
@@ -351,7 +351,7 @@ Partial Class frmQuestion
         '
         Me.rtfAnswer3.Location = New System.Drawing.Point(20, 90)
         Me.rtfAnswer3.Name = "rtfAnswer3"
-        Me.rtfAnswer3.Size = New System.Drawing.Size(420, 40)
+        Me.rtfAnswer3.Size = New System.Drawing.Size(390, 40)
         Me.rtfAnswer3.ReadOnly = True
         Me.pnlAllOptions.Controls.Add(Me.rtfAnswer3)
         '
@@ -367,7 +367,7 @@ Partial Class frmQuestion
         '
         Me.rtfAnswer4.Location = New System.Drawing.Point(20, 135)
         Me.rtfAnswer4.Name = "rtfAnswer4"
-        Me.rtfAnswer4.Size = New System.Drawing.Size(420, 40)
+        Me.rtfAnswer4.Size = New System.Drawing.Size(390, 40)
         Me.rtfAnswer4.ReadOnly = True
         Me.pnlAllOptions.Controls.Add(Me.rtfAnswer4)
         '
@@ -383,7 +383,7 @@ Partial Class frmQuestion
         '
         Me.rtfAnswer5.Location = New System.Drawing.Point(20, 180)
         Me.rtfAnswer5.Name = "rtfAnswer5"
-        Me.rtfAnswer5.Size = New System.Drawing.Size(420, 40)
+        Me.rtfAnswer5.Size = New System.Drawing.Size(390, 40)
         Me.rtfAnswer5.ReadOnly = True
         Me.pnlAllOptions.Controls.Add(Me.rtfAnswer5)
         '
@@ -407,7 +407,7 @@ Partial Class frmQuestion
         '
         Me.optgrpAnswer.Location = New System.Drawing.Point(5, 418)
         Me.optgrpAnswer.Name = "optgrpAnswer"
-        Me.optgrpAnswer.Size = New System.Drawing.Size(440, 45)
+        Me.optgrpAnswer.Size = New System.Drawing.Size(410, 45)
         Me.optgrpAnswer.Text = "Right answer"
         Me.pnlMain.Controls.Add(Me.optgrpAnswer)
         '
@@ -422,7 +422,7 @@ Partial Class frmQuestion
         '
         'rdbB
         '
-        Me.rdbB.Location = New System.Drawing.Point(95, 17)
+        Me.rdbB.Location = New System.Drawing.Point(90, 17)
         Me.rdbB.Name = "rdbB"
         Me.rdbB.Size = New System.Drawing.Size(45, 20)
         Me.rdbB.Text = "B"
@@ -431,7 +431,7 @@ Partial Class frmQuestion
         '
         'rdbC
         '
-        Me.rdbC.Location = New System.Drawing.Point(180, 17)
+        Me.rdbC.Location = New System.Drawing.Point(170, 17)
         Me.rdbC.Name = "rdbC"
         Me.rdbC.Size = New System.Drawing.Size(45, 20)
         Me.rdbC.Text = "C"
@@ -440,7 +440,7 @@ Partial Class frmQuestion
         '
         'rdbD
         '
-        Me.rdbD.Location = New System.Drawing.Point(265, 17)
+        Me.rdbD.Location = New System.Drawing.Point(250, 17)
         Me.rdbD.Name = "rdbD"
         Me.rdbD.Size = New System.Drawing.Size(45, 20)
         Me.rdbD.Text = "D"
@@ -449,7 +449,7 @@ Partial Class frmQuestion
         '
         'rdbE
         '
-        Me.rdbE.Location = New System.Drawing.Point(350, 17)
+        Me.rdbE.Location = New System.Drawing.Point(330, 17)
         Me.rdbE.Name = "rdbE"
         Me.rdbE.Size = New System.Drawing.Size(45, 20)
         Me.rdbE.Text = "E"
@@ -460,7 +460,7 @@ Partial Class frmQuestion
         '
         Me.pnlNumericAnswer.Location = New System.Drawing.Point(5, 468)
         Me.pnlNumericAnswer.Name = "pnlNumericAnswer"
-        Me.pnlNumericAnswer.Size = New System.Drawing.Size(440, 150)
+        Me.pnlNumericAnswer.Size = New System.Drawing.Size(410, 150)
         Me.pnlNumericAnswer.Enabled = False
         Me.pnlMain.Controls.Add(Me.pnlNumericAnswer)
         '
@@ -476,7 +476,7 @@ Partial Class frmQuestion
         '
         Me.txtNumericAnswer.Location = New System.Drawing.Point(55, 5)
         Me.txtNumericAnswer.Name = "txtNumericAnswer"
-        Me.txtNumericAnswer.Size = New System.Drawing.Size(170, 20)
+        Me.txtNumericAnswer.Size = New System.Drawing.Size(160, 20)
         Me.pnlNumericAnswer.Controls.Add(Me.txtNumericAnswer)
         '
         'B7
@@ -609,9 +609,9 @@ Partial Class frmQuestion
         '
         'GroupBox1
         '
-        Me.GroupBox1.Location = New System.Drawing.Point(235, 0)
+        Me.GroupBox1.Location = New System.Drawing.Point(225, 0)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(200, 85)
+        Me.GroupBox1.Size = New System.Drawing.Size(180, 85)
         Me.GroupBox1.Text = "Range"
         Me.pnlNumericAnswer.Controls.Add(Me.GroupBox1)
         '
@@ -627,7 +627,7 @@ Partial Class frmQuestion
         '
         Me.txtNumericAnswerLower.Location = New System.Drawing.Point(55, 19)
         Me.txtNumericAnswerLower.Name = "txtNumericAnswerLower"
-        Me.txtNumericAnswerLower.Size = New System.Drawing.Size(135, 20)
+        Me.txtNumericAnswerLower.Size = New System.Drawing.Size(115, 20)
         Me.GroupBox1.Controls.Add(Me.txtNumericAnswerLower)
         '
         'lblUpper
@@ -642,62 +642,62 @@ Partial Class frmQuestion
         '
         Me.txtNumericAnswerUpper.Location = New System.Drawing.Point(55, 49)
         Me.txtNumericAnswerUpper.Name = "txtNumericAnswerUpper"
-        Me.txtNumericAnswerUpper.Size = New System.Drawing.Size(135, 20)
+        Me.txtNumericAnswerUpper.Size = New System.Drawing.Size(115, 20)
         Me.GroupBox1.Controls.Add(Me.txtNumericAnswerUpper)
         '
         'grpAction
         '
-        Me.grpAction.Location = New System.Drawing.Point(490, 120)
+        Me.grpAction.Location = New System.Drawing.Point(450, 120)
         Me.grpAction.Name = "grpAction"
-        Me.grpAction.Size = New System.Drawing.Size(205, 240)
+        Me.grpAction.Size = New System.Drawing.Size(195, 240)
         Me.grpAction.Text = ""
         Me.Controls.Add(Me.grpAction)
         '
         'btnAddNew
         '
-        Me.btnAddNew.Location = New System.Drawing.Point(10, 15)
+        Me.btnAddNew.Location = New System.Drawing.Point(8, 15)
         Me.btnAddNew.Name = "btnAddNew"
-        Me.btnAddNew.Size = New System.Drawing.Size(90, 26)
+        Me.btnAddNew.Size = New System.Drawing.Size(88, 26)
         Me.btnAddNew.Text = "Add New"
         Me.grpAction.Controls.Add(Me.btnAddNew)
         '
         'btnEdit
         '
-        Me.btnEdit.Location = New System.Drawing.Point(105, 15)
+        Me.btnEdit.Location = New System.Drawing.Point(100, 15)
         Me.btnEdit.Name = "btnEdit"
-        Me.btnEdit.Size = New System.Drawing.Size(90, 26)
+        Me.btnEdit.Size = New System.Drawing.Size(88, 26)
         Me.btnEdit.Text = "Edit"
         Me.grpAction.Controls.Add(Me.btnEdit)
         '
         'btnSave
         '
-        Me.btnSave.Location = New System.Drawing.Point(10, 45)
+        Me.btnSave.Location = New System.Drawing.Point(8, 45)
         Me.btnSave.Name = "btnSave"
-        Me.btnSave.Size = New System.Drawing.Size(90, 26)
+        Me.btnSave.Size = New System.Drawing.Size(88, 26)
         Me.btnSave.Text = "Save"
         Me.grpAction.Controls.Add(Me.btnSave)
         '
         'btnCancel
         '
-        Me.btnCancel.Location = New System.Drawing.Point(105, 45)
+        Me.btnCancel.Location = New System.Drawing.Point(100, 45)
         Me.btnCancel.Name = "btnCancel"
-        Me.btnCancel.Size = New System.Drawing.Size(90, 26)
+        Me.btnCancel.Size = New System.Drawing.Size(88, 26)
         Me.btnCancel.Text = "Cancel"
         Me.grpAction.Controls.Add(Me.btnCancel)
         '
         'btnRemove
         '
-        Me.btnRemove.Location = New System.Drawing.Point(10, 75)
+        Me.btnRemove.Location = New System.Drawing.Point(8, 75)
         Me.btnRemove.Name = "btnRemove"
-        Me.btnRemove.Size = New System.Drawing.Size(90, 26)
+        Me.btnRemove.Size = New System.Drawing.Size(88, 26)
         Me.btnRemove.Text = "Remove"
         Me.grpAction.Controls.Add(Me.btnRemove)
         '
         'btnExplanation
         '
-        Me.btnExplanation.Location = New System.Drawing.Point(105, 75)
+        Me.btnExplanation.Location = New System.Drawing.Point(100, 75)
         Me.btnExplanation.Name = "btnExplanation"
-        Me.btnExplanation.Size = New System.Drawing.Size(90, 26)
+        Me.btnExplanation.Size = New System.Drawing.Size(88, 26)
         Me.btnExplanation.Text = "Explanation"
         Me.grpAction.Controls.Add(Me.btnExplanation)
         '
@@ -745,7 +745,7 @@ Partial Class frmQuestion
         '
         Me.lnkAddedBy.Location = New System.Drawing.Point(80, 163)
         Me.lnkAddedBy.Name = "lnkAddedBy"
-        Me.lnkAddedBy.Size = New System.Drawing.Size(115, 18)
+        Me.lnkAddedBy.Size = New System.Drawing.Size(105, 18)
         Me.lnkAddedBy.Text = ""
         Me.grpAction.Controls.Add(Me.lnkAddedBy)
         '
@@ -761,7 +761,7 @@ Partial Class frmQuestion
         '
         Me.lnkEnabledBy.Location = New System.Drawing.Point(80, 188)
         Me.lnkEnabledBy.Name = "lnkEnabledBy"
-        Me.lnkEnabledBy.Size = New System.Drawing.Size(115, 18)
+        Me.lnkEnabledBy.Size = New System.Drawing.Size(105, 18)
         Me.lnkEnabledBy.Text = ""
         Me.grpAction.Controls.Add(Me.lnkEnabledBy)
         '
@@ -775,16 +775,16 @@ Partial Class frmQuestion
         '
         'grpIsPublic
         '
-        Me.grpIsPublic.Location = New System.Drawing.Point(490, 362)
+        Me.grpIsPublic.Location = New System.Drawing.Point(450, 362)
         Me.grpIsPublic.Name = "grpIsPublic"
-        Me.grpIsPublic.Size = New System.Drawing.Size(205, 45)
+        Me.grpIsPublic.Size = New System.Drawing.Size(195, 45)
         Me.grpIsPublic.Text = ""
         Me.grpIsPublic.Visible = False
         Me.Controls.Add(Me.grpIsPublic)
         '
         'rdbOnlyForTest
         '
-        Me.rdbOnlyForTest.Location = New System.Drawing.Point(8, 17)
+        Me.rdbOnlyForTest.Location = New System.Drawing.Point(5, 17)
         Me.rdbOnlyForTest.Name = "rdbOnlyForTest"
         Me.rdbOnlyForTest.Size = New System.Drawing.Size(95, 20)
         Me.rdbOnlyForTest.Text = "Only for test"
@@ -792,17 +792,17 @@ Partial Class frmQuestion
         '
         'rdbEverywhere
         '
-        Me.rdbEverywhere.Location = New System.Drawing.Point(105, 17)
+        Me.rdbEverywhere.Location = New System.Drawing.Point(100, 17)
         Me.rdbEverywhere.Name = "rdbEverywhere"
-        Me.rdbEverywhere.Size = New System.Drawing.Size(95, 20)
+        Me.rdbEverywhere.Size = New System.Drawing.Size(90, 20)
         Me.rdbEverywhere.Text = "Everywhere"
         Me.grpIsPublic.Controls.Add(Me.rdbEverywhere)
         '
         'grpMode
         '
-        Me.grpMode.Location = New System.Drawing.Point(490, 410)
+        Me.grpMode.Location = New System.Drawing.Point(450, 410)
         Me.grpMode.Name = "grpMode"
-        Me.grpMode.Size = New System.Drawing.Size(205, 125)
+        Me.grpMode.Size = New System.Drawing.Size(195, 125)
         Me.grpMode.Text = "Show"
         Me.Controls.Add(Me.grpMode)
         '
@@ -848,9 +848,9 @@ Partial Class frmQuestion
         '
         'grpMarks
         '
-        Me.grpMarks.Location = New System.Drawing.Point(490, 538)
+        Me.grpMarks.Location = New System.Drawing.Point(450, 538)
         Me.grpMarks.Name = "grpMarks"
-        Me.grpMarks.Size = New System.Drawing.Size(205, 45)
+        Me.grpMarks.Size = New System.Drawing.Size(195, 45)
         Me.grpMarks.Text = "Marks"
         Me.Controls.Add(Me.grpMarks)
         '
@@ -858,7 +858,7 @@ Partial Class frmQuestion
         '
         Me.cmbMarkTypes.Location = New System.Drawing.Point(10, 16)
         Me.cmbMarkTypes.Name = "cmbMarkTypes"
-        Me.cmbMarkTypes.Size = New System.Drawing.Size(185, 21)
+        Me.cmbMarkTypes.Size = New System.Drawing.Size(175, 21)
         Me.cmbMarkTypes.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbMarkTypes.Items.AddRange(New Object() {"All", "one", "two"})
         Me.grpMarks.Controls.Add(Me.cmbMarkTypes)
@@ -866,12 +866,13 @@ Partial Class frmQuestion
         'frmQuestion
         '
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(700, 620)
+        Me.ClientSize = New System.Drawing.Size(650, 620)
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "frmQuestion"
         Me.Text = "Add & Edit Questions"
         Me.ResumeLayout(False)
     End Sub
+
 
 
     Friend WithEvents lD As System.Windows.Forms.Label
