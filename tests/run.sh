@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Builds the program, its stand-ins and the tests, then runs every test under Xvfb. The tests
-# start and stop their own instance of the web service stand-in (port 63375).
+# start and stop their own instance of the web service stand-in, on a free port.
 set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build stubs/WebService/Host/StandInHost.vbproj -nologo -v q

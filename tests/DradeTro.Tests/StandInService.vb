@@ -1,6 +1,6 @@
 ''' <summary>
-''' Starts the web service stand-in (stubs/WebService) on port 63375 with a data file of its own,
-''' fresh from the seed, for the whole test run, and stops it afterwards.
+''' Starts the web service stand-in (stubs/WebService) on a free port of 127.0.0.1 with a data file
+''' of its own, fresh from the seed, for the whole test run, and stops it afterwards.
 ''' </summary>
 <SetUpFixture> Public Class StandInService
     Private Shared host As Process
@@ -9,12 +9,17 @@
     <OneTimeSetUp> Public Sub StartHost()
         Dim repo = IO.Path.GetFullPath(IO.Path.Combine(TestContext.CurrentContext.TestDirectory, "../../../../.."))
         DataFolder = IO.Path.Combine(IO.Path.GetTempPath(), "dradetro-tests-" & Guid.NewGuid().ToString("N"))
-        host = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --port 63375 --data ""{1}""",
-                             IO.Path.Combine(repo, "stubs/WebService/Host/bin/Debug/net48/StandInHost.exe"), IO.Path.Combine(DataFolder, "data.xml"))) With {.UseShellExecute = False})
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim url = "http://127.0.0.1:" & port & "/WebService_Pagination.asmx"
+        host = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --port {2} --data ""{1}""",
+                             IO.Path.Combine(repo, "stubs/WebService/Host/bin/Debug/net48/StandInHost.exe"), IO.Path.Combine(DataFolder, "data.xml"), port)) With {.UseShellExecute = False})
         For i As Integer = 1 To 150
             Try
                 Using client As New Net.WebClient()
-                    client.DownloadString("http://127.0.0.1:63375/WebService_Pagination.asmx?WSDL")
+                    client.DownloadString(url & "?WSDL")
                 End Using
                 Exit For
             Catch ex As Net.WebException
@@ -22,7 +27,7 @@
             End Try
         Next
         ' The program's own setting, pointed at this instance (Mono reads no config file for a test assembly).
-        DradeTro.My.MySettings.Default("VelriNix_VelriNix_WebService_Pagination") = "http://127.0.0.1:63375/WebService_Pagination.asmx"
+        DradeTro.My.MySettings.Default("VelriNix_VelriNix_WebService_Pagination") = url
         Ui.Reset()
     End Sub
 
