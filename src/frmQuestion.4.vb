@@ -444,17 +444,8 @@ Partial Public Class frmQuestion
         Try
 
             ' Maps RowCount to a row index in the filtered table. For example, 7 gives 7, 10 gives
-            ' 10, 23 gives 3 and 30 gives (29 Mod 10) = 9.
-            Dim c As Long = 0
-            If (RowCount < 11) Then
-                c = RowCount
-            Else
-                If (RowCount Mod 10 = 0) Then
-                    c = (RowCount - 1) Mod 10
-                Else
-                    c = RowCount Mod 10
-                End If
-            End If
+            ' 0 and 23 gives 3.
+            Dim c As Long = RowCount Mod 10
             Dim objQuestionENT As New VelriNix.QuestionENT
             objQuestionENT.QuestionUniqueID = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(c)("jkuh"))
             objQuestionENT.QuestionNo = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(c)("roduc"))

@@ -655,9 +655,7 @@ Partial Public Class frmQuestion
 
                 If dtFilter.Rows.Count > 0 Then
                     dsFillterQuestions.Tables.Add(dtFilter)
-                    ' With Option Strict Off, + adds the numeric string, so 8 rows with a first
-                    ' rowNo of "1" show 9.
-                    lblQuestionTotalCount.Text = dtFilter.Rows.Count + dtFilter.Rows(0)("rowNo").ToString()
+                    lblQuestionTotalCount.Text = dtFilter.Rows.Count
                     lblQuestionCount.Text = dtFilter.Rows(0)("rowNo").ToString()
 
                     ' A single row disables all navigation. Otherwise navigation starts at the

@@ -111,4 +111,170 @@ Public Class QuestionTests
         q.rtfQuestion.Text = text
         q.rtfAnswer1.Text = answer & "1" : q.rtfAnswer2.Text = answer & "2" : q.rtfAnswer3.Text = answer & "3" : q.rtfAnswer4.Text = answer & "4"
     End Sub
+    ''' <summary>Questions that another user added, straight through the service.</summary>
+    Private Sub AddQuestionsThroughService(ByVal count As Integer, Optional ByVal demo As Boolean = False, Optional ByVal marks As Integer = 1)
+        Dim ws As New DradeTro.VelriNix.WebService_Pagination
+        For n As Integer = 1 To count
+            ws.InsertQuestionV2(New DradeTro.VelriNix.QuestionENT With {.SubjectID = q.cmbSubject.SelectedValue, .TopicID = q.cmbTopic.SelectedValue, .Section = 1,
+                                .Question = "Q" & n, .CorrectAnswerOption = 1, .IsDemo = demo, .IsEnable = True, .Mark = marks, .UserID = 2, .Counter = 0}, common.collegeStreamID, common.key, 7)
+        Next
+    End Sub
+
+    <Test> Public Sub BrowsingPastTheFirstTen()
+        ChooseTopic("Waves")
+        AddQuestionsThroughService(23)
+        ChooseTopic("Optics")
+        ChooseTopic("Waves")
+        Assert.AreEqual("23", q.lblQuestionTotalCount.Text)
+        Assert.AreEqual(3, q.cmbQuesCount.Items.Count)
+        For n As Integer = 1 To 11
+            q.btnNext.PerformClick()
+        Next
+        Assert.AreEqual({"12", "Q12"}, {q.lblQuestionCount.Text, q.rtfQuestion.Text.Trim()})
+        q.btnPrevious.PerformClick()
+        Assert.AreEqual("Q11", q.rtfQuestion.Text.Trim())
+        q.btnLast.PerformClick()
+        Assert.AreEqual({"23", "Q23"}, {q.lblQuestionCount.Text, q.rtfQuestion.Text.Trim()})
+        Assert.IsFalse(q.btnNext.Enabled)
+        q.btnFirst.PerformClick()
+        Assert.AreEqual("Q1", q.rtfQuestion.Text.Trim())
+        q.txtJumpToQuestion.Text = "17"
+        q.btnGoToQuestion.PerformClick()
+        Assert.AreEqual({"17", "Q17"}, {q.lblQuestionCount.Text, q.rtfQuestion.Text.Trim()})
+        q.cmbQuesCount.SelectedIndex = 0
+        Assert.AreEqual("Q1", q.rtfQuestion.Text.Trim())
+        q.txtJumpToQuestion.Text = "24"
+        q.btnGoToQuestion.PerformClick()
+        Assert.AreEqual("Enter a question number from 1 to 23", Ui.LastMessage)
+    End Sub
+
+    <Test> Public Sub FilteringQuestions()
+        ChooseTopic("Waves")
+        AddQuestionsThroughService(2)
+        AddQuestionsThroughService(1, demo:=True)
+        AddQuestionsThroughService(1, marks:=2)
+        ChooseTopic("Optics")
+        ChooseTopic("Waves")
+        q.rdbDemo.Checked = True
+        Assert.AreEqual({"1", "1"}, {q.lblQuestionCount.Text, q.lblQuestionTotalCount.Text}, String.Join(" | ", Ui.Messages))
+        Assert.IsTrue(q.chkIsDemo.Checked)
+        q.rdbAll.Checked = True
+        q.cmbMarkTypes.SelectedIndex = 2
+        Assert.AreEqual({"1", "2"}, {q.lblQuestionTotalCount.Text, q.cmbMarks.Text})
+        q.cmbMarkTypes.SelectedIndex = 1
+        Assert.AreEqual("3", q.lblQuestionTotalCount.Text)
+        q.btnNext.PerformClick()
+        q.btnNext.PerformClick()
+        Assert.IsFalse(q.btnNext.Enabled)
+        q.rdbNotEnabled.Checked = True
+        Assert.AreEqual({"0", ""}, {q.lblQuestionCount.Text, q.rtfQuestion.Text})
+        q.rdbAll.Checked = True
+        q.cmbMarkTypes.SelectedIndex = 0
+        Assert.AreEqual("4", q.lblQuestionTotalCount.Text)
+    End Sub
+
+    <Test> Public Sub EditingAQuestion()
+        ChooseTopic("Optics")
+        AddQuestion("Old text", q.rdbA)
+        q.btnEdit.PerformClick()
+        q.rtfQuestion.Text = "New text"
+        q.rdbD.Checked = True
+        q.btnSave.PerformClick()
+        Assert.Contains("Question updated successfully", Ui.Messages)
+        ChooseTopic("Waves")
+        ChooseTopic("Optics")
+        Assert.AreEqual("New text", q.rtfQuestion.Text.Trim())
+        Assert.IsTrue(q.rdbD.Checked)
+    End Sub
+
+    <Test> Public Sub RemovingAQuestion()
+        ChooseTopic("Optics")
+        AddQuestionsThroughService(3)
+        ChooseTopic("Waves")
+        ChooseTopic("Optics")
+        q.btnNext.PerformClick()
+        Ui.Answer = "No"
+        q.btnRemove.PerformClick()
+        Assert.AreEqual("3", q.lblQuestionTotalCount.Text)
+        Ui.Answer = "Yes"
+        q.btnRemove.PerformClick()
+        Assert.AreEqual("Question Deleted Successfully", Ui.LastMessage)
+        Assert.AreEqual({"1", "2", "Q1"}, {q.lblQuestionCount.Text, q.lblQuestionTotalCount.Text, q.rtfQuestion.Text.Trim()})
+        q.btnNext.PerformClick()
+        Assert.AreEqual("Q3", q.rtfQuestion.Text.Trim())
+    End Sub
+
+    <Test> Public Sub SavingAndReopeningAnExplanation()
+        ChooseTopic("Optics")
+        AddQuestionsThroughService(1)
+        ChooseTopic("Waves")
+        ChooseTopic("Optics")
+        Ui.OnDialog = Sub(f As Form)
+                          Dim explanation = CType(f, frmExplanation)
+                          explanation.rtfExplanation.Text = "Because of refraction."
+                          explanation.btnUpdate.PerformClick()
+                      End Sub
+        q.btnExplanation.PerformClick()
+        Assert.AreEqual("Explanation updated successfully", Ui.LastMessage)
+        Dim shown As String = Nothing
+        Ui.OnDialog = Sub(f As Form)
+                          shown = CType(f, frmExplanation).rtfExplanation.Text
+                          f.Close()
+                      End Sub
+        q.btnExplanation.PerformClick()
+        Assert.AreEqual("Because of refraction.", shown.Trim())
+    End Sub
+
+    <Test> Public Sub SwitchingSections()
+        q.rdbGeneralAptitude.Checked = True
+        Assert.AreEqual(-1, q.cmbSubject.FindStringExact(subjectName))
+        q.rdbStreamName.Checked = True
+        Assert.AreNotEqual(-1, q.cmbSubject.FindStringExact(subjectName))
+    End Sub
+    <Test> Public Sub RemovingAndEditingPastTheFirstTen()
+        ChooseTopic("Optics")
+        AddQuestionsThroughService(12)
+        ChooseTopic("Waves")
+        ChooseTopic("Optics")
+        q.txtJumpToQuestion.Text = "11"
+        q.btnGoToQuestion.PerformClick()
+        q.btnRemove.PerformClick()
+        Assert.AreEqual("Question Deleted Successfully", Ui.LastMessage)
+        Assert.AreEqual({"11", "11", "Q12"}, {q.lblQuestionCount.Text, q.lblQuestionTotalCount.Text, q.rtfQuestion.Text.Trim()})
+        q.btnLast.PerformClick()
+        q.btnEdit.PerformClick()
+        AddQuestionText("Q12 edited", "x")
+        q.rdbB.Checked = True
+        q.btnSave.PerformClick()
+        Assert.Contains("Question updated successfully", Ui.Messages)
+        q.btnFirst.PerformClick()
+        q.btnLast.PerformClick()
+        Assert.AreEqual({"11", "Q12 edited"}, {q.lblQuestionCount.Text, q.rtfQuestion.Text.Trim()})
+    End Sub
+
+    <Test> Public Sub OnlyTheAuthorOwnerOrAdministratorMayChangeAQuestion()
+        ChooseTopic("Optics")
+        AddQuestion("Admin's question", q.rdbA)
+        Session.CloseAll()
+        mdi = Session.SignIn("staff@institute.example", "staff123")
+        mdi.menustripAddQuestions.PerformClick()
+        q = Session.Screen(Of frmQuestion)(mdi)
+        ChooseTopic("Optics")
+        q.btnEdit.PerformClick()
+        q.btnSave.PerformClick()
+        q.btnRemove.PerformClick()
+        CollectionAssert.AreEqual({"You do not have permission to remove this question", "You do not have permission to remove this question"}, Ui.Messages.Skip(Ui.Messages.Count - 2))
+    End Sub
+
+    <Test> Public Sub FailuresAreStoredThroughTheService()
+        ChooseTopic("Optics")
+        q.btnAddNew.PerformClick()
+        AddQuestionText("Marks?", "m")
+        q.rdbA.Checked = True
+        q.cmbMarks.Text = "x"
+        q.btnSave.PerformClick()
+        Assert.AreEqual("Oops...!!! Error occur. Please try again.", Ui.LastMessage)
+        Dim stored = StandInService.StoredTable("AppErrors").Select("ObjectName = 'frmQuestion'").Select(Function(r) CStr(r("OperationType"))).ToList()
+        CollectionAssert.IsSubsetOf({"InsertQuestion", "btnSave_Click"}, stored)
+    End Sub
 End Class
