@@ -218,7 +218,6 @@ Partial Class frmSubject
         Me.MinimizeBox = False
         Me.Name = "frmSubject"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Add & Edit Subject"
         Me.pnlSubject.ResumeLayout(False)
         Me.pnlSubject.PerformLayout()

@@ -268,9 +268,9 @@ Public Class frmSubject
             Dim objWS As WebService_Pagination = New WebService_Pagination
             ' User type 19 lists subjects through a different service call.
             If userTypeID = 19 Then
-                dtSubject = objWS.GetAllVelriNixSubjects(pgroupID, isDefaultGroup, collegeID, isIndividual, userID, section, collegeStreamID, key)
+                dtSubject = objWS.GetAllVelriNixSubjects(pgroupID, isDefaultGroup, collegeID, userID, isIndividual, section, collegeStreamID, key)
             Else
-                dtSubject = objWS.GetAllSubjectsByGroupID51(pgroupID, isDefaultGroup, collegeID, isIndividual, userID, section, collegeStreamID, key)
+                dtSubject = objWS.GetAllSubjectsByGroupID51(pgroupID, isDefaultGroup, collegeID, userID, isIndividual, section, collegeStreamID, key)
             End If
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
@@ -356,6 +356,7 @@ Public Class frmSubject
                 ' Detaches the grid before FillSubject clears the dataset's tables.
                 dgvSubject.DataSource = Nothing
                 FillSubject(dtSubject)
+                btnAddnew()
             End If
         Catch objWebEx As System.Net.WebException
             MsgBox("Opps...!!! We are unable to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
@@ -376,6 +377,7 @@ Public Class frmSubject
                 WaitWindow.Show(AddressOf GetSubjectData)
                 dgvSubject.DataSource = Nothing
                 FillSubject(dtSubject)
+                btnAddnew()
             End If
         Catch objWebEx As System.Net.WebException
             MsgBox("Opps...!!! We are unable to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
