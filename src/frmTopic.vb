@@ -122,8 +122,15 @@ Public Class frmTopic
             End If
 
             ' Binding through the relation limits the grid and the text box to the topics of the
-            ' subject selected in cmb_subject.
-            topicSource = New BindingSource(subjectSource, "relation1")
+            ' subject selected in cmb_subject. DataSource is set as a property so the list follows
+            ' the chosen subject. Before the subject changes, the name box is cleared (a subject
+            ' without topics leaves it empty) and the first topic is made current, so the grid's
+            ' current row is never past the end of the new list.
+            topicSource = New BindingSource With {.DataSource = subjectSource, .DataMember = "relation1"}
+            AddHandler subjectSource.CurrentChanged, Sub()
+                                                         txttopic.Text = ""
+                                                         topicSource.Position = 0
+                                                     End Sub
             myCol(0) = sgs.Relations("relation1").ChildTable.Columns("SubjectID")
             myCol(1) = sgs.Relations("relation1").ChildTable.Columns("TopicID")
 
@@ -246,7 +253,7 @@ Public Class frmTopic
                         FillDropDownLists()
                         ' Rebinding moves the combo to the first subject, so the subject saved by
                         ' DeleteTopic is selected again.
-                        cmb_subject.SelectedValue = intSubjectID.ToString
+                        cmb_subject.SelectedValue = intSubjectID
                     End If
                 End If
             Else
