@@ -183,8 +183,8 @@ Module common
 
     Public Function CheckFileExistAndWriteFile(ByVal fileName As String) As String
         Try
-            ' For example, "UserFiles/a.jpg" maps to StartupPath\UserFiles\a.jpg.
-            Dim imgPath As String = Application.StartupPath & "\" & fileName.Replace("/", "\")
+            ' For example, "UserFiles/a.jpg" maps to StartupPath\UserFiles\a.jpg, with the system's separator.
+            Dim imgPath As String = Application.StartupPath & IO.Path.DirectorySeparatorChar & fileName.Replace("/", IO.Path.DirectorySeparatorChar)
             If IO.File.Exists(imgPath) = False Then
                 Dim client As New WebClient()
                 Dim bytes As Byte() = client.DownloadData(websitename & fileName)
