@@ -283,10 +283,11 @@ Public Class DradeTroMDI
             msAddRemove = CType(flpMenuStrip.Controls("MenuStrip1"), MenuStrip)
             Dim cntMenus As Integer = msAddRemove.Items.Count
 
-            ' Keeps the first 28 items and removes the rest. The end bound is fixed when the loop
-            ' starts, so i is stepped back after each removal and the i < cntMenus check stops
-            ' further removals. With 30 items, index 28 is removed twice, leaving 28.
-            For i As Integer = 28 To cntMenus - 1
+            ' Keeps the 7 designer items and removes the group items added before. The end bound is
+            ' fixed when the loop starts, so i is stepped back after each removal and the
+            ' i < cntMenus check stops further removals. With 9 items, index 7 is removed twice,
+            ' leaving 7.
+            For i As Integer = 7 To cntMenus - 1
                 If i < cntMenus Then
                     msAddRemove.Items.RemoveAt(i)
                     cntMenus = cntMenus - 1
