@@ -5,6 +5,7 @@ Public MustInherit Class FormTests
     End Sub
 
     <TearDown> Public Sub CloseForms()
+        common.pGroupOwnerID = 0
         Session.CloseAll()
     End Sub
 End Class

@@ -1,11 +1,5 @@
 Public Class LoginTests
-    <SetUp> Public Sub SetUp()
-        Ui.Reset()
-    End Sub
-
-    <TearDown> Public Sub TearDown()
-        Session.CloseAll()
-    End Sub
+    Inherits FormTests
 
     <Test> Public Sub SigningInOpensTheMainWindowWithTheUsersNameAndGroups()
         Dim mdi = Session.SignIn("staff@institute.example", "staff123")

@@ -1,10 +1,10 @@
 Public Class QuestionTests
+    Inherits FormTests
     Private mdi As DradeTroMDI
     Private q As frmQuestion
     Private subjectName As String
 
-    <SetUp> Public Sub SetUp()
-        Ui.Reset()
+    <SetUp> Public Sub OpenQuestions()
         mdi = Session.SignIn("admin@institute.example", "admin123")
         subjectName = "Physics " & Guid.NewGuid().ToString("N").Substring(0, 6)
         Dim ws As New DradeTro.VelriNix.WebService_Pagination
@@ -15,10 +15,6 @@ Public Class QuestionTests
         Next
         mdi.menustripAddQuestions.PerformClick()
         q = Session.Screen(Of frmQuestion)(mdi)
-    End Sub
-
-    <TearDown> Public Sub TearDown()
-        Session.CloseAll()
     End Sub
 
     Private Sub ChooseTopic(ByVal topic As String)

@@ -2,14 +2,7 @@ Imports System.Reflection
 
 ''' <summary>Set-up and steps shared by the tests of Add &amp; Edit Subjects and Add &amp; Edit Topics.</summary>
 Public MustInherit Class ScreenTests
-    <SetUp> Public Sub SetUp()
-        Ui.Reset()
-    End Sub
-
-    <TearDown> Public Sub TearDown()
-        common.pGroupOwnerID = 0
-        Session.CloseAll()
-    End Sub
+    Inherits FormTests
 
     Protected Shared Function NewName(ByVal prefix As String) As String
         Return prefix & " " & Guid.NewGuid().ToString("N").Substring(0, 8)

@@ -1,7 +1,5 @@
 Public Class WaitWindowTests
-    <SetUp> Public Sub SetUp()
-        Ui.Reset()
-    End Sub
+    Inherits FormTests
 
     <Test> Public Sub ShowReturnsTheWorkersResult()
         Dim result = WaitWindow.Show(Sub(sender As Object, e As WaitWindowEventArgs) e.Result = 42)
