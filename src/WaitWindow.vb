@@ -13,6 +13,9 @@ Public Class WaitWindow
         window._WorkerMethod = workerMethod
         Using gui As New WaitWindowGUI(window)
             gui.ShowDialog()
+            ' Mono gives the focus back to no control when the dialog closes: put it on the caller's.
+            Dim caller As ContainerControl = TryCast(workerMethod.Target, ContainerControl)
+            If caller IsNot Nothing AndAlso caller.ActiveControl IsNot Nothing Then caller.ActiveControl.Focus()
             If gui._Error IsNot Nothing Then Throw gui._Error
             Return gui._Result
         End Using

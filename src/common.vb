@@ -62,7 +62,7 @@ Module common
     Private smtpServerPort As Integer = 25
     Public isNewMDI As Integer = 0
 
-    Public websitename As String = "https://www.tutorportal.example/"
+    Public websitename As String = My.Settings.WebsiteName
     Public isDashboardPostEnable As Boolean
     Public pisFriendsWall As Boolean
     Public pFriendID As Long

@@ -587,15 +587,15 @@ Partial Public Class frmQuestion
 
     Public Sub GetFillterQuestionData()
         Try
-            If dsFillterQuestions IsNot Nothing And dsQuestions IsNot Nothing AndAlso dsQuestions.Tables.Count > 0 And dsFillterQuestions.Tables.Count > 0 _
-                        AndAlso dsQuestions.Tables(cmbTopic.Text) IsNot Nothing And dsFillterQuestions.Tables(cmbTopic.Text) IsNot Nothing Then
+            If dsFillterQuestions IsNot Nothing And dsQuestions IsNot Nothing AndAlso dsQuestions.Tables.Count > 0 _
+                        AndAlso dsQuestions.Tables(cmbTopic.Text) IsNot Nothing Then
 
                 Dim dtFilter As New DataTable
                 Dim dt As New DataTable
                 dt = dsQuestions.Tables(cmbTopic.Text)
                 ' The filtered table for the topic is rebuilt from dsQuestions. It is added back
                 ' only when the filter matches at least one row.
-                dsFillterQuestions.Tables.Remove(cmbTopic.Text)
+                If dsFillterQuestions.Tables.Contains(cmbTopic.Text) Then dsFillterQuestions.Tables.Remove(cmbTopic.Text)
                 Dim strNumeric As String = ""
                 ' Mark text "one" or "two" narrows the type filter by marks. Any other text adds
                 ' no condition.

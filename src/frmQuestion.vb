@@ -247,6 +247,9 @@ Partial Public Class frmQuestion
             btnRemove.Enabled = False
             btnExplanation.Enabled = False
             btnSave.Enabled = False
+            btnAddNew.Enabled = True
+            EnableReadOnlyTextboxes()
+            RadioButtonDisable()
         End If
     End Sub
 

@@ -63,6 +63,15 @@ Namespace My
                 Return CType(Me("VelriNix_VelriNix_WebService_Pagination"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.tutorportal.example/")>  _
+        Public ReadOnly Property WebsiteName() As String
+            Get
+                Return CType(Me("WebsiteName"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

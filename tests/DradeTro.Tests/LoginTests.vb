@@ -74,4 +74,13 @@ Public Class LoginTests
         Dim again = Application.OpenForms.OfType(Of DradeTroMDI).Last(Function(f) f.Visible)
         Assert.AreEqual("Asha K Admin", again.lblUserName.Text)
     End Sub
+
+    <Test> Public Sub TheUsersPhotoIsDownloadedFromTheSiteAndShown()
+        Dim photo = IO.Path.Combine(Application.StartupPath, "UserFiles", "staff.png")
+        IO.File.Delete(photo)
+        Dim mdi = Session.SignIn("staff@institute.example", "staff123")
+        Assert.IsTrue(IO.File.Exists(photo))
+        Dim shown = CType(mdi.picPhoto.Image, Drawing.Bitmap)
+        Assert.AreEqual({&HFF9CB3C7, &HFF3B4A5A}, {shown.GetPixel(5, 5).ToArgb(), shown.GetPixel(63, 56).ToArgb()})
+    End Sub
 End Class

@@ -15,16 +15,9 @@ Public Class ProgramStartTests
         If Not program.HasExited Then program.Kill()
     End Sub
 
-    Private Function Xdotool(ByVal args As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim output = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return output.Trim()
-    End Function
-
     Private Function WaitForLoginWindow() As String
         For i As Integer = 1 To 100
-            Dim id = Xdotool("search --name ""VelriNix :: Login""")
+            Dim id = Ui.Xdotool("search --name ""VelriNix :: Login""")
             If id <> "" Then Return id.Split(ControlChars.Lf)(0)
             Threading.Thread.Sleep(200)
         Next
@@ -40,11 +33,11 @@ Public Class ProgramStartTests
         Dim id = WaitForLoginWindow()
         Threading.Thread.Sleep(1000)
         ' Geometry lines: "Position: X,Y (screen: 0)" and "Geometry: WxH"; the form's client is 516 wide.
-        Dim lines = Xdotool("getwindowgeometry " & id).Split(ControlChars.Lf)
+        Dim lines = Ui.Xdotool("getwindowgeometry " & id).Split(ControlChars.Lf)
         Dim pos = lines(1).Split(":"c)(1).Trim().Split(" "c)(0).Split(","c)
         Dim size = lines(2).Split(":"c)(1).Trim().Split("x"c)
         Dim scale = CDbl(size(0)) / 516
-        Xdotool(String.Format("mousemove {0} {1} click 1", CInt(pos(0) + 466 * scale), CInt(pos(1) + 200 * scale)))
+        Ui.Xdotool(String.Format("mousemove {0} {1} click 1", CInt(pos(0) + 466 * scale), CInt(pos(1) + 200 * scale)))
         Assert.IsTrue(program.WaitForExit(15000))
     End Sub
 End Class

@@ -273,4 +273,29 @@ Public Class QuestionTests
         Dim stored = StandInService.StoredTable("AppErrors").Select("ObjectName = 'frmQuestion'").Select(Function(r) CStr(r("OperationType"))).ToList()
         CollectionAssert.IsSubsetOf({"InsertQuestion", "btnSave_Click"}, stored)
     End Sub
+
+    <Test> Public Sub CancellingAnAddInAnEmptyTopicLeavesAddNewOn()
+        ChooseTopic("Optics")
+        q.btnAddNew.PerformClick()
+        q.btnCancel.PerformClick()
+        Assert.AreEqual({True, True, False}, {q.btnAddNew.Enabled, q.rtfQuestion.ReadOnly, q.btnSave.Enabled})
+    End Sub
+
+    <Test> Public Sub AFilterAfterOneThatMatchedNothingShowsItsQuestions()
+        ChooseTopic("Waves")
+        AddQuestionsThroughService(2)
+        ChooseTopic("Optics")
+        ChooseTopic("Waves")
+        q.cmbMarkTypes.SelectedIndex = 2
+        Assert.AreEqual("0", q.lblQuestionCount.Text)
+        q.cmbMarkTypes.SelectedIndex = 1
+        Assert.AreEqual({"1", "2", "Q1"}, {q.lblQuestionCount.Text, q.lblQuestionTotalCount.Text, q.rtfQuestion.Text.Trim()})
+    End Sub
+
+    <Test> Public Sub TypingAQuestionAfterTheWaitWindow()
+        ChooseTopic("Optics")
+        q.btnAddNew.PerformClick()
+        Ui.ClickAndType(q.rtfQuestion, "Typed")
+        Assert.AreEqual("Typed", q.rtfQuestion.Text)
+    End Sub
 End Class

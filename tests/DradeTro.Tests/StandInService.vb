@@ -28,6 +28,7 @@
         Next
         ' The program's own setting, pointed at this instance (Mono reads no config file for a test assembly).
         DradeTro.My.MySettings.Default("VelriNix_VelriNix_WebService_Pagination") = url
+        DradeTro.My.MySettings.Default("WebsiteName") = "http://127.0.0.1:" & port & "/"
         ' As the program's start does (My/Application.Designer.vb): no WinForms synchronization context.
         WindowsFormsSynchronizationContext.AutoInstall = False
         Threading.SynchronizationContext.SetSynchronizationContext(Nothing)

@@ -53,6 +53,23 @@ Public Module Ui
         Loop
     End Function
 
+    ''' <summary>Runs xdotool on this display, as a user's mouse and keyboard; returns what it printed.</summary>
+    Public Function Xdotool(ByVal args As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim output = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return output.Trim()
+    End Function
+
+    ''' <summary>Clicks into the box with the mouse and types the text on the keyboard.</summary>
+    Public Sub ClickAndType(ByVal box As Control, ByVal text As String)
+        Dim centre = box.PointToScreen(New Drawing.Point(box.Width \ 2, box.Height \ 2))
+        Xdotool(String.Format("mousemove {0} {1} click 1", centre.X, centre.Y))
+        Settle()
+        Xdotool("type --delay 50 """ & text & """")
+        Settle()
+    End Sub
+
     ''' <summary>Lets the forms handle what is waiting, as the message loop would between clicks.</summary>
     Public Sub Settle()
         For i As Integer = 1 To 5

@@ -72,6 +72,15 @@ Public Class ListenerWorkerRequest
         Return data.Path
     End Function
 
+    ' SimpleWorkerRequest takes what follows the first folder as path info; the site's files need the whole path.
+    Public Overrides Function GetFilePath() As String
+        Return data.Path
+    End Function
+
+    Public Overrides Function GetPathInfo() As String
+        Return ""
+    End Function
+
     Public Overrides Function GetQueryString() As String
         Return data.Query
     End Function
