@@ -68,7 +68,7 @@ Public Class DradeTroMDI
             Me.sw.Start()
 
             If SplitContainer.Panel1.Controls.Count > 0 Then
-                SplitContainer.Panel1.Controls.RemoveAt(0)
+                SplitContainer.Panel1.Controls(0).Dispose()
             End If
 
             ''isDefaultGroup
@@ -132,7 +132,7 @@ Public Class DradeTroMDI
     Private Sub menustripAddSubjects_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menustripAddSubjects.Click
         Try
             If SplitContainer.Panel1.Controls.Count > 0 Then
-                SplitContainer.Panel1.Controls.RemoveAt(0)
+                SplitContainer.Panel1.Controls(0).Dispose()
             End If
 
             Dim child As New frmSubject()
@@ -155,7 +155,7 @@ Public Class DradeTroMDI
     Private Sub menustripAddTopic_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menustripAddTopic.Click
         Try
             If SplitContainer.Panel1.Controls.Count > 0 Then
-                SplitContainer.Panel1.Controls.RemoveAt(0)
+                SplitContainer.Panel1.Controls(0).Dispose()
             End If
 
             Dim child As New frmTopic()
@@ -179,7 +179,7 @@ Public Class DradeTroMDI
         Try
 
             If SplitContainer.Panel1.Controls.Count > 0 Then
-                SplitContainer.Panel1.Controls.RemoveAt(0)
+                SplitContainer.Panel1.Controls(0).Dispose()
             End If
 
             Dim child As New frmQuestion()
@@ -253,7 +253,7 @@ Public Class DradeTroMDI
             pGroupOwnerID = Convert.ToInt64(IDs(4))
 
             If SplitContainer.Panel1.Controls.Count > 0 Then
-                SplitContainer.Panel1.Controls.RemoveAt(0)
+                SplitContainer.Panel1.Controls(0).Dispose()
             End If
 
             Dim child As New frmQuestion()
@@ -377,7 +377,7 @@ Public Class DradeTroMDI
     Private Sub tsmiSummary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiSummary.Click
         Try
             If SplitContainer.Panel1.Controls.Count > 0 Then
-                SplitContainer.Panel1.Controls.RemoveAt(0)
+                SplitContainer.Panel1.Controls(0).Dispose()
             End If
 
             Dim child As New frmAddSummary()

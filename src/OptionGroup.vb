@@ -43,6 +43,7 @@ Public Class OptionGroup
         End Try
     End Sub
     Protected Overrides Sub OnControlAdded(ByVal e As System.Windows.Forms.ControlEventArgs)
+        MyBase.OnControlAdded(e)
         If TypeOf e.Control Is RadioButton Then
             AddHandler CType(e.Control, RadioButton).CheckedChanged, AddressOf Me.rb_CheckedChanged
         End If

@@ -51,7 +51,7 @@ Partial Friend Class WaitWindowGUI
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.TransparencyKey = System.Drawing.Color.Transparent
         CType(Me.picLoading, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

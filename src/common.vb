@@ -175,6 +175,9 @@ Module common
             Dim g As Graphics
             g = Graphics.FromImage(theBitmap)
             g.DrawImage(ss, 0, 0, theBitmap.Width + 1, theBitmap.Height + 1)
+            g.Dispose()
+            ss.Dispose()
+            img.Dispose()
             Return theBitmap
         Catch ex As Exception
             Return My.Resources.NoImages

@@ -151,11 +151,11 @@ Public Class frmAddSummary
 
         Catch ex As Exception
             Dim ws As New VelriNix.WebService_Pagination
+            Throw
         End Try
     End Sub
     ''' <summary>
-    ''' If GetSubjectData failed, dtSubject is Nothing, Clone throws, and the combo silently keeps
-    ''' its previous list.
+    ''' If dtSubject is Nothing, Clone throws, and the combo silently keeps its previous list.
     ''' </summary>
     Private Sub FillSubject()
         Try
@@ -210,6 +210,7 @@ Public Class frmAddSummary
                 ds.Tables.Add(dtTopic)
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -307,8 +308,8 @@ Public Class frmAddSummary
             If cmbTopic.SelectedIndex > 0 Then
                 Control.CheckForIllegalCrossThreadCalls = False '28 Dec 2011
                 Dim obj As Object = WaitWindow.Show(AddressOf GetSummaryData)
-                ' GetSummaryData swallows its errors, so Nothing here means the lookup failed. The
-                ' editor then keeps its previous text.
+                ' GetSummaryData throws its errors, so Nothing here means the service sent no
+                ' table. The editor then keeps its previous text.
                 If Not obj Is Nothing Then
                     Dim dt As DataTable = CType(obj, DataTable)
 
@@ -355,6 +356,7 @@ Public Class frmAddSummary
             Dim dt As DataTable = ws.GetSummaryByID51(common.collegeID, common.userID, common.isIndividual, Convert.ToInt32(cmbSubject.SelectedValue), Convert.ToInt32(cmbTopic.SelectedValue), section, common.collegeStreamID, common.key)
             e.Result = dt
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -411,8 +413,7 @@ Public Class frmAddSummary
                             path = nodes(i).Attributes(j).Value
                             ' The extension is the text after the first dot of the second "/"
                             ' segment, e.g. src "Tech_Summary_3_7_files/image001.png" gives "png".
-                            ' A src without "/" or "." throws here, and the outer Catch then
-                            ' silently skips the remaining nodes in this collection.
+                            ' A src without "/" or "." throws here, and the save fails.
                             Dim imgType As String = path.Split("/"c)(1).Split("."c)(1)
 
                             ' Only images that exist as files under the HTML folder are uploaded
@@ -471,7 +472,7 @@ Public Class frmAddSummary
             Next
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Public Sub SaveRTFFileName(ByVal richText As String, ByVal rtfFileName As String)
@@ -550,7 +551,7 @@ Public Class frmAddSummary
             Dim isSave As Boolean = True
             If Not System.IO.File.Exists(htmlpath & "\\" & strFileName & ".html") Then
                 isSave = False
-                Dim docrtf As Object = New Microsoft.Office.Interop.Word.Document
+                Dim docrtf As Object = Nothing
                 Try
                     With WordApp
                         docrtf = .Documents.Open(rtfPath & "\\" & strFileName & ".rtf", Format:=Microsoft.Office.Interop.Word.WdOpenFormat.wdOpenFormatRTF)
@@ -561,11 +562,11 @@ Public Class frmAddSummary
                         isSave = True
                     End With
                 Catch ex As Exception
-                    ' If the conversion fails, htmlChildNode stays empty. The service is still
-                    ' called, with the RTF only.
+                    ' A failed conversion is thrown, so no summary is saved without its HTML.
                     isSave = False
+                    Throw
                 Finally
-                    docrtf.Close()
+                    If docrtf IsNot Nothing Then docrtf.Close()
                 End Try
             End If
 
@@ -580,7 +581,7 @@ Public Class frmAddSummary
                 For rr = 0 To tbl.ChildNodes.Count - 1
                     If tbl.ChildNodes(rr).Name = "div" Then
                         If tbl.ChildNodes(rr).HasChildNodes Then
-                            RemoveAttributes(tbl.ChildNodes)
+                            RemoveAttributes(tbl.ChildNodes(rr).ChildNodes)
                         End If
                         ' The removal matches only this exact empty-paragraph markup.
                         htmlChildNode = htmlChildNode & tbl.ChildNodes(rr).InnerHtml.ToString.Replace("<p><span>&nbsp;</span></p>", "")
@@ -595,7 +596,7 @@ Public Class frmAddSummary
             ' anything else shows "updated".
             isSuccess = gt.InsertUpdateSummaryV2(subjectID, topicID, rtfChildNode, htmlChildNode, counter, common.isIndividual, section, common.collegeStreamID, common.key)
         Catch ex As Exception
-
+            Throw
         Finally
             ' Word is started for every save, even when the conversion is skipped, so it is always
             ' quit here along with the folder cleanup.

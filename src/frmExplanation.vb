@@ -50,7 +50,7 @@ Public Class frmExplanation
     Private Sub btnUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Try
             'Exit sub if No text 
-            If rtfExplanation.Rtf.Trim = String.Empty Then
+            If rtfExplanation.Text.Trim = String.Empty Then
                 MsgBox("Enter explanation.", MsgBoxStyle.Information, common.GetMessageTitle)
                 rtfExplanation.Focus()
                 Exit Sub
@@ -169,7 +169,7 @@ Public Class frmExplanation
             If Not System.IO.File.Exists(htmlpath + "\\" + strFileName + ".html") Then
                 ' Word's filtered HTML export writes images into a companion folder beside the
                 ' .html, and RemoveAttributes reads them from there.
-                Dim MS_doc As Object = New Word.DocumentClass
+                Dim MS_doc As Object = Nothing
                 Try
                     'Open the selected Rtf file into MS Word
                     MS_doc = MS_App.Documents.Open(rtfPath & "\\" & strFileName & ".rtf", Format:=Word.WdOpenFormat.wdOpenFormatRTF)
@@ -181,7 +181,7 @@ Public Class frmExplanation
                     Dim result As Integer = WebService_Pagination.InsertTAAppError(Me.Name, ex.Message, common.userID, "UpdateExplanation", common.collegeStreamID)
                     Throw
                 Finally
-                    MS_doc.Close()
+                    If MS_doc IsNot Nothing Then MS_doc.Close()
                 End Try
             End If
 
@@ -195,7 +195,7 @@ Public Class frmExplanation
                     'Content from html file(within div tag) will get store in db
                     If node.ChildNodes(i).Name = "div" Then
                         If node.ChildNodes(i).HasChildNodes Then
-                            RemoveAttributes(node.ChildNodes)
+                            RemoveAttributes(node.ChildNodes(i).ChildNodes)
                         End If
                         ' strContent builds up across divs, and each div triggers a save of
                         ' everything so far. With several divs, the last save holds all of them,
@@ -218,10 +218,10 @@ Public Class frmExplanation
             End If
         Catch ex As Exception
             Dim objAdmin As New VelriNix.WebService_Pagination
-            ' On any error, if the server reports that an explanation already exists for jk and
-            ' section, the error is swallowed and treated as success. Otherwise it is logged and
-            ' rethrown.
-            If objAdmin.checkExplnInsertOrNot(jk, section, common.collegeStreamID) Then
+            ' On any error while saving a new explanation, if the server reports that one now
+            ' exists for jk and section, the error is swallowed and treated as success. Otherwise
+            ' it is logged and rethrown.
+            If btnUpdate.Text.ToLower = "save" AndAlso objAdmin.checkExplnInsertOrNot(jk, section, common.collegeStreamID) Then
                 isSuccess = True
             End If
             If isSuccess = False Then

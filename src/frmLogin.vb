@@ -19,11 +19,11 @@ Public Class frmLogin
 
     Public Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
-            If Trim(Len(txtUserName.Text)) = 0 Then
+            If Len(Trim(txtUserName.Text)) = 0 Then
                 MsgBox("Enter User Name", MsgBoxStyle.Information, "VelriNix")
                 txtUserName.Focus()
                 Exit Sub
-            ElseIf Trim(Len(txtPassword.Text)) = 0 Then
+            ElseIf Len(Trim(txtPassword.Text)) = 0 Then
                 MsgBox("Enter Password", MsgBoxStyle.Information, "VelriNix")
                 txtPassword.Focus()
                 Exit Sub
@@ -33,7 +33,7 @@ Public Class frmLogin
             ds = WaitWindow.Show(AddressOf CheckAuthentication)
 
 
-            If ds Is Nothing Or ds.Tables.Count = 0 Then
+            If ds Is Nothing OrElse ds.Tables.Count = 0 Then
                 MsgBox("Error Occured, Please try again", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "VelriNix")
                 Exit Sub
             Else
@@ -44,14 +44,10 @@ Public Class frmLogin
                     Exit Sub
                 End If
 
-                If dt Is Nothing Or dt.Rows.Count = 0 Then
+                ' The service checks the password and sends no row for a wrong one.
+                If dt Is Nothing OrElse dt.Rows.Count = 0 Then
                     MsgBox("Incorrect Password, Try Again", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "VelriNix")
                     Exit Sub
-                ElseIf Not dt Is Nothing And dt.Rows.Count > 0 Then
-                    If Not Convert.ToString(dt.Rows(0).Item("UserPassword")) = txtPassword.Text.Trim Then
-                        MsgBox("Incorrect Password, Try Again", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "VelriNix")
-                        Exit Sub
-                    End If
                 End If
 
                 If dt.Rows(0)("IsLocked") = "1" Then
@@ -129,7 +125,6 @@ Public Class frmLogin
                     common.intTimeDifference = -270
                 End Try
 
-                Me.Hide()
                 Dim objDradeTroMDI As New DradeTroMDI
                 objDradeTroMDI.StartPosition = FormStartPosition.WindowsDefaultLocation
 
@@ -143,6 +138,7 @@ Public Class frmLogin
                 Else
                     objDradeTroMDI.picPhoto.Image = common.GetImage(common.strPhoto)
                 End If
+                Me.Hide()
                 objDradeTroMDI.Show()
             End If
 

@@ -108,13 +108,13 @@ Partial Public Class frmQuestion
             btnExplanation.Enabled = False
             btnEdit.Enabled = False
             If dsFillterQuestions IsNot Nothing AndAlso dsFillterQuestions.Tables.Count > 0 Then
-                If RowCount < 10 Then
-                    ' Within the first ten rows, the new number is one past the rows already
-                    ' loaded.
+                If GTQuesCount <= 10 Then
+                    ' A topic of at most ten questions is loaded whole, so the new number is one
+                    ' past the rows already loaded.
                     lblQuestionCount.Text = dsFillterQuestions.Tables(cmbTopic.Text).Rows.Count + 1
                 Else
 
-                    ' Past the first ten rows, numbering follows the running total. RowCount
+                    ' Past ten questions, numbering follows the running total. RowCount
                     ' becomes the new 0-based index, e.g. GTQuesCount 25 gives label 26 and
                     ' RowCount 25.
                     lblQuestionCount.Text = GTQuesCount + 1

@@ -183,16 +183,14 @@ Partial Public Class frmQuestion
                     Me.SaveRTFFileName(content, rtfPath & "\\" & strFileName & ".rtf")
                 End If
                 ' dataExists is True only when the HTML file already exists or Word saved it. A
-                ' failed conversion leaves that part's HTML as "" and the loop goes on to the next
-                ' part.
+                ' failed conversion is thrown, so no question is saved without that part.
                 Dim dataExists As Boolean = True
                 If Not File.Exists(htmlpath & "\\" & strFileName & ".html") Then
                     dataExists = False
                 End If
 
                 If Not File.Exists(htmlpath & "\\" & strFileName & ".html") Then
-                    Dim wordDocument As Object
-                    wordDocument = New Word.DocumentClass
+                    Dim wordDocument As Object = Nothing
                     Try
                         wordDocument = wordapp.Documents.Open(rtfPath & "\\" & strFileName & ".rtf", Format:=Word.WdOpenFormat.wdOpenFormatRTF)
                         ' Filtered HTML is used here, and this is the file HtmlAgilityPack loads
@@ -203,10 +201,11 @@ Partial Public Class frmQuestion
 
                     Catch ed As Exception
                         dataExists = False
+                        Throw
                     Finally
-                        ' The document is closed in every case so it does not stay open in the
-                        ' shared Word instance.
-                        wordDocument.Close()
+                        ' The opened document is closed in every case so it does not stay open in
+                        ' the shared Word instance.
+                        If wordDocument IsNot Nothing Then wordDocument.Close()
                     End Try
                 End If
                 If dataExists = True Then
@@ -217,20 +216,17 @@ Partial Public Class frmQuestion
 
                     Dim htmlDocNode As HtmlNode
                     htmlDocNode = htmlDoc.DocumentNode.SelectSingleNode("/html/body")
-                    Dim sb As Object
+                    Dim sb As Object = ""
 
                     Dim cnt As Integer
                     For cnt = 0 To htmlDocNode.ChildNodes.Count - 1
                         If htmlDocNode.ChildNodes.Item(cnt).Name = "div" Then
                             If htmlDocNode.ChildNodes.Item(cnt).HasChildNodes Then
-                                ' The whole list of body children is passed, not only the current
-                                ' div.
-                                RemoveAttributes(htmlDocNode.ChildNodes)
+                                RemoveAttributes(htmlDocNode.ChildNodes.Item(cnt).ChildNodes)
                             End If
 
-                            ' sb is reset after every div, so when the body holds several divs
-                            ' only the last one's HTML stays in the part's variable. Empty
-                            ' paragraphs of the form <p><span>&nbsp;</span></p> are removed first.
+                            ' sb gathers the HTML of every div of the body. Empty paragraphs of
+                            ' the form <p><span>&nbsp;</span></p> are removed first.
                             sb = sb & htmlDocNode.ChildNodes.Item(cnt).InnerHtml.ToString.Replace("<p><span>&nbsp;</span></p>", "")
                             If iCnt = 0 Then
                                 q = sb
@@ -253,7 +249,6 @@ Partial Public Class frmQuestion
                                     p = sb
                                 End If
                             End If
-                            sb = ""
                         Else
                         End If
                     Next

@@ -389,7 +389,7 @@ Partial Public Class frmQuestion
                     isConvert = False
                 End If
                 If File.Exists(htmlpath & "\\" & strFileName & ".html") = False Then
-                    Dim doc1 As Object = New Microsoft.Office.Interop.Word.Document()
+                    Dim doc1 As Object = Nothing
 
                     Try
                         doc1 = wordApplication.Documents.Open(rtfPath & "\\" & strFileName & ".rtf", [ReadOnly]:=Missing.Value, _
@@ -406,9 +406,10 @@ Partial Public Class frmQuestion
 
                     Catch ex As Exception
                         isConvert = False
+                        Throw
                     Finally
-                        'Close the Word document, but leave the Word application open.
-                        doc1.Close()
+                        'Close the opened Word document, but leave the Word application open.
+                        If doc1 IsNot Nothing Then doc1.Close()
 
                     End Try
                 End If
@@ -421,13 +422,13 @@ Partial Public Class frmQuestion
 
                     Dim xBodyNode As HtmlAgilityPack.HtmlNode = doc.DocumentNode.SelectSingleNode("/html/body")
 
-                    Dim body
+                    Dim body As Object = ""
 
                     For k As Integer = 0 To xBodyNode.ChildNodes.Count - 1
                         If xBodyNode.ChildNodes(k).Name = "div" Then
 
                             If xBodyNode.ChildNodes(k).HasChildNodes Then
-                                RemoveAttributes(xBodyNode.ChildNodes)
+                                RemoveAttributes(xBodyNode.ChildNodes(k).ChildNodes)
 
                             End If
 
@@ -461,9 +462,7 @@ Partial Public Class frmQuestion
                             If i = 6 AndAlso chkisCDQ.Checked Then
                                 question.parahtmlFormat = body
                             End If
-                            ' body is reset after each div, so when the body holds several divs,
-                            ' the HTML of the last div is what remains in the field.
-                            body = ""
+                            ' body gathers the HTML of every div of the body.
 
                         End If
                     Next

@@ -96,6 +96,7 @@ Public Class frmSubject
             ' Reset before each call; the worker sets it only when the service reports success,
             ' and only then is the list rebound.
             isSuccess = False
+            Control.CheckForIllegalCrossThreadCalls = False
             MsgBox(WaitWindow.Show(AddressOf InsertSubject).ToString, MsgBoxStyle.Information, GetMessageTitle)
             If isSuccess Then
                 FillSubject(dtSubject)
@@ -109,6 +110,8 @@ Public Class frmSubject
             Dim objError As WebService_Pagination = New WebService_Pagination
             Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "btn_save_Click", collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = True
         End Try
     End Sub
 
@@ -127,6 +130,7 @@ Public Class frmSubject
                 Exit Sub
             End If
             isSuccess = False
+            Control.CheckForIllegalCrossThreadCalls = False
             MsgBox(WaitWindow.Show(AddressOf UpdateSubject).ToString, MsgBoxStyle.Information, GetMessageTitle)
             If isSuccess Then
                 FillSubject(dtSubject)
@@ -140,6 +144,8 @@ Public Class frmSubject
             Dim objError As WebService_Pagination = New WebService_Pagination
             Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "btn_update_Click", collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = True
         End Try
     End Sub
 

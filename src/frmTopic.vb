@@ -207,9 +207,8 @@ Public Class frmTopic
 
     Private Sub btn_edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_edit.Click
         Try
-            ' isUpdateEnable is set only in dgvTopic_CellContentClick. It starts False and keeps
-            ' the value from the last cell-content click, even after the selection moves by
-            ' keyboard or the subject changes.
+            ' isUpdateEnable is set in dgvTopic_CellContentClick for the current row. It starts
+            ' False, before any row of the grid is current.
             If isUpdateEnable Then
                 Enable()
                 btn_cancel.Enabled = True
@@ -399,6 +398,7 @@ Public Class frmTopic
                 e.Result = "Error occured"
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -427,7 +427,7 @@ Public Class frmTopic
             End If
         Catch ex As Exception
             Dim objServer As New VelriNix.WebService_Pagination
-            Exit Sub
+            Throw
         End Try
     End Sub
 
@@ -436,7 +436,7 @@ Public Class frmTopic
             Dim result As Integer
             Dim objTopicENTs As New VelriNix.TopicENT
             ' This needs a current topic row. With no topics under the subject, the lookup fails
-            ' and the Catch below ends the call with no e.Result set.
+            ' and the Catch below throws it to btn_remove_Click.
             objTopicENTs.SubjectID = Convert.ToInt32(topicSource(topicSource.Position).item("SubjectID"))
             objTopicENTs.TopicID = CInt(topicSource(topicSource.Position).item("TopicID"))
             objTopicENTs.CollegeID = collegeID
@@ -456,19 +456,19 @@ Public Class frmTopic
             ElseIf result = 2 Then
                 e.Result = "You can not delete this topic"
             Else
-                e.Result = "Error Occured" + e.Result.ToString
+                e.Result = "Error Occured"
             End If
         Catch ex As Exception
             Dim objServer As New VelriNix.WebService_Pagination
-            Exit Sub
+            Throw
         End Try
     End Sub
 
     ''' <summary>
-    ''' CellContentClick fires only when the content of a cell is clicked. A RowIndex of -1 is the
-    ''' header row, so it is ignored.
+    ''' CellContentClick fires when the content of a cell is clicked, and CellEnter whenever a row
+    ''' becomes current, by mouse or keyboard. A RowIndex of -1 is the header row, so it is ignored.
     ''' </summary>
-    Private Sub dgvTopic_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvTopic.CellContentClick
+    Private Sub dgvTopic_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvTopic.CellContentClick, dgvTopic.CellEnter
         Try
             If e.RowIndex > -1 Then
                 ' A row is editable by its owner (UserID matching originalUserID), by the group

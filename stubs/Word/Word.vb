@@ -54,8 +54,4 @@ Namespace Microsoft.Office.Interop.Word
         Public Sub Close(Optional ByVal SaveChanges As Object = Nothing, Optional ByVal OriginalFormat As Object = Nothing, Optional ByVal RouteDocument As Object = Nothing)
         End Sub
     End Class
-
-    Public Class DocumentClass
-        Inherits Document
-    End Class
 End Namespace

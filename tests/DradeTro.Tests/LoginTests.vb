@@ -19,6 +19,10 @@ Public Class LoginTests
         Next
         CollectionAssert.AreEqual({"Enter User Name", "Enter Password", "Incorrect Password, Try Again", "Incorrect Password, Try Again",
                                    "Your account has been locked, please contact to your faculty/HOD to unlock your account."}, Ui.Messages)
+        ' The service checks the password: the client gets no row for a wrong one, and never the password.
+        Dim ws As New DradeTro.VelriNix.WebService_Pagination
+        Assert.AreEqual(0, ws.GetUserDetails7("staff@institute.example", "wrong").Tables(0).Rows.Count)
+        Assert.IsFalse(ws.GetUserDetails7("staff@institute.example", "staff123").Tables(0).Columns.Contains("UserPassword"))
     End Sub
 
     Private Function CheckVersion(ByVal ParamArray rows()() As Object) As String
@@ -43,12 +47,15 @@ Public Class LoginTests
 
     <Test> Public Sub TheSideMenuOpensEachScreen()
         Dim mdi = Session.SignIn("admin@institute.example", "admin123")
+        Dim previous = mdi.SplitContainer.Panel1.Controls(0)
         For Each item In {(mdi.menustripAddSubjects, GetType(frmSubject), "Add & Edit Subject"), (mdi.menustripAddTopic, GetType(frmTopic), "Add & Edit Topic"),
                           (mdi.tsmiSummary, GetType(frmAddSummary), "Add & Edit Summary"), (mdi.menustripAddQuestions, GetType(frmQuestion), "Add & Edit Questions")}
             item.Item1.PerformClick()
             Assert.IsInstanceOf(item.Item2, mdi.SplitContainer.Panel1.Controls(0))
             Assert.AreEqual(1, mdi.SplitContainer.Panel1.Controls.Count)
             Assert.AreEqual("VelriNix :: " & item.Item3, mdi.Text)
+            Assert.IsTrue(previous.IsDisposed, "the screen left is closed")
+            previous = mdi.SplitContainer.Panel1.Controls(0)
         Next
     End Sub
 

@@ -221,6 +221,31 @@ Public Class QuestionTests
         Assert.AreEqual("Because of refraction.", shown.Trim())
     End Sub
 
+    <Test> Public Sub AnExplanationOfSeveralSectionsKeepsEachWithItsImage()
+        ChooseTopic("Optics")
+        AddQuestionsThroughService(1)
+        ChooseTopic("Waves")
+        ChooseTopic("Optics")
+        ' What Word writes for a page of two sections with a picture in each: the page and its images under HTML.
+        Dim page = String.Join("_", "Tech_E", Ui.GetField(q, "qid"), q.cmbSubject.SelectedValue, q.cmbTopic.SelectedValue, q.txt_jkuh.Text)
+        Dim folder = IO.Path.Combine(DradeTro.My.Application.Info.DirectoryPath, "HTML", page & "_files")
+        IO.Directory.CreateDirectory(folder)
+        Dim html = ""
+        For Each n In {1, 2}
+            IO.File.WriteAllBytes(IO.Path.Combine(folder, "image00" & n & ".png"), {CByte(n)})
+            html &= "<div><p>Part " & n & "<img src=""" & page & "_files/image00" & n & ".png""></p></div>"
+        Next
+        IO.File.WriteAllText(IO.Path.Combine(folder, "..", page & ".html"), "<html><body>" & html & "</body></html>")
+        Ui.OnDialog = Sub(f As Form)
+                          CType(f, frmExplanation).rtfExplanation.Text = "Part 1 Part 2"
+                          CType(f, frmExplanation).btnUpdate.PerformClick()
+                      End Sub
+        q.btnExplanation.PerformClick()
+        Assert.AreEqual("Explanation updated successfully", Ui.LastMessage)
+        Dim stored = StandInService.StoredTable("Explanations").Rows.Find(CInt(q.txt_jkuh.Text))("HTMLExplanation")
+        Assert.AreEqual("<p>Part 1<img src=""/Images/CS/" & page & "1.png""></p><p>Part 2<img src=""/Images/CS/" & page & "2.png""></p>", stored)
+    End Sub
+
     <Test> Public Sub SwitchingSections()
         q.rdbGeneralAptitude.Checked = True
         Assert.AreEqual(-1, q.cmbSubject.FindStringExact(subjectName))

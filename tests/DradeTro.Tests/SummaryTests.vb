@@ -95,6 +95,31 @@ Public Class SummaryTests
         Assert.IsFalse(IO.Directory.Exists(IO.Path.Combine(DradeTro.My.Application.Info.DirectoryPath, "HTML")))
     End Sub
 
+    <Test> Public Sub EachStepSaysSoWhenTheServiceCannotBeReached()
+        Dim first = NewTopic(1, "Up " & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim second = NewTopic(1, "Down " & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim form = OpenSummary("admin@institute.example", "admin123")
+        Choose(form.cmbSubject, first(0))
+        Choose(form.cmbTopic, first(1))
+        form.rtfSummary.Text = "Lost"
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim closed = "http://127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port & "/WebService_Pagination.asmx"
+        probe.Stop()
+        Dim url = DradeTro.My.MySettings.Default("VelriNix_VelriNix_WebService_Pagination")
+        DradeTro.My.MySettings.Default("VelriNix_VelriNix_WebService_Pagination") = closed
+        Try
+            form.btnSaveUpdate.PerformClick()
+            Choose(form.cmbSubject, second(0))
+            form.rdbGeneralAptitude.Checked = True
+            Ui.Settle()
+        Finally
+            DradeTro.My.MySettings.Default("VelriNix_VelriNix_WebService_Pagination") = url
+        End Try
+        CollectionAssert.AreEqual(Enumerable.Repeat("Opps...!!! We are unable to process your request. Please try again.", 3), Ui.Messages)
+        Assert.AreEqual(0, StandInService.StoredTable("Summaries").Select("TopicID = " & first(1)).Length)
+    End Sub
+
     <Test> Public Sub ASummarySavedByType0CannotBeChangedByStaff()
         Dim ids = NewTopic(1, "Lock " & Guid.NewGuid().ToString("N").Substring(0, 8))
         Call New DradeTro.VelriNix.WebService_Pagination().InsertUpdateSummaryV2(ids(0), ids(1), "{\rtf1 Locked}", "<p>Locked</p>", 1, 0, 1, 173, "")

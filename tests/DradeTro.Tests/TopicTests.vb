@@ -106,6 +106,13 @@ Public Class TopicTests
         f.btn_edit.PerformClick()
         f.btn_remove.PerformClick()
         CollectionAssert.AreEqual({"You do not have permission to update this Topic", "You do not have permission to remove this Topic"}, Ui.Messages)
+        ' Rights follow the current row: a click on an own topic, then the keyboard onto the administrator's.
+        AddTopic(f, adminSubject, "Own topic 2")
+        SelectSubject(f, adminSubject)
+        ClickCell(f.dgvTopic, "Own topic 2")
+        f.dgvTopic.CurrentCell = f.dgvTopic.Rows(Array.IndexOf(Names(f.dgvTopic), "Admin topic")).Cells(0)
+        f.btn_remove.PerformClick()
+        Assert.AreEqual("You do not have permission to remove this Topic", Ui.LastMessage)
         common.userTypeID = 19
         Assert.IsTrue(CanEdit(f, f.dgvTopic, "Admin topic"))
         SelectSubject(f, subject)

@@ -10,8 +10,8 @@ Public Class WebService_Pagination
 
 #Region "Sign in and errors"
     ''' <summary>
-    ''' Eight tables: 0 the user row (empty when there is no such user; the client compares the
-    ''' password itself), 1 permissions, 2 key, 3 versions, 4 default group id, 5 the user's
+    ''' Eight tables: 0 the user row without its password (empty when there is no such user or the
+    ''' password is wrong), 1 permissions, 2 key, 3 versions, 4 default group id, 5 the user's
     ''' groups, 6 the current (default) group, 7 time difference in minutes.
     ''' </summary>
     <WebMethod()>
@@ -20,7 +20,7 @@ Public Class WebService_Pagination
             Dim users As DataTable = Store.Table("Users")
             Dim user As DataRow = Nothing
             For Each r As DataRow In users.Rows
-                If String.Equals(CStr(r("UserName")), Trim(userName), StringComparison.OrdinalIgnoreCase) Then
+                If String.Equals(CStr(r("UserName")), Trim(userName), StringComparison.OrdinalIgnoreCase) AndAlso CStr(r("UserPassword")) = password Then
                     user = r
                     Exit For
                 End If
@@ -30,6 +30,7 @@ Public Class WebService_Pagination
             Dim userRows As New List(Of DataRow)
             If user IsNot Nothing Then userRows.Add(user)
             result.Tables.Add(Store.CopyRows(users, userRows, "User"))
+            result.Tables("User").Columns.Remove("UserPassword")
 
             Dim permissions As DataTable = Store.Table("Permissions")
             Dim permissionRows As New List(Of DataRow)
