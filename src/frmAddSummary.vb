@@ -79,8 +79,10 @@ Public Class frmAddSummary
                 WaitWindow.Show(AddressOf SaveUpdateSummary)
                 If isSuccess = 1 Then
                     MsgBox("Summary saved successfully", MsgBoxStyle.Information, common.GetMessageTitle) '04 Jan 2012
-                Else
+                ElseIf isSuccess > 0 Then
                     MsgBox("Summary updated successfully", MsgBoxStyle.Information, common.GetMessageTitle) '04 Jan 2012
+                Else
+                    MsgBox("Error occured", MsgBoxStyle.Information, common.GetMessageTitle)
                 End If
             Else
                 MsgBox("You do not have permission to Add/Edit summary for this topic", MsgBoxStyle.Information, common.GetMessageTitle) '07 Jan 2012
@@ -593,7 +595,7 @@ Public Class frmAddSummary
             Dim gt As New VelriNix.WebService_Pagination
 
             ' The returned value decides the message in btnSaveUpdate_Click: 1 shows "saved",
-            ' anything else shows "updated".
+            ' another positive value "updated", and 0 or less an error.
             isSuccess = gt.InsertUpdateSummaryV2(subjectID, topicID, rtfChildNode, htmlChildNode, counter, common.isIndividual, section, common.collegeStreamID, common.key)
         Catch ex As Exception
             Throw

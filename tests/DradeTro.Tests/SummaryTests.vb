@@ -95,13 +95,19 @@ Public Class SummaryTests
         Assert.IsFalse(IO.Directory.Exists(IO.Path.Combine(DradeTro.My.Application.Info.DirectoryPath, "HTML")))
     End Sub
 
-    <Test> Public Sub EachStepSaysSoWhenTheServiceCannotBeReached()
+    <Test> Public Sub FailuresAreReportedNotShownAsSuccess()
         Dim first = NewTopic(1, "Up " & Guid.NewGuid().ToString("N").Substring(0, 8))
         Dim second = NewTopic(1, "Down " & Guid.NewGuid().ToString("N").Substring(0, 8))
         Dim form = OpenSummary("admin@institute.example", "admin123")
         Choose(form.cmbSubject, first(0))
         Choose(form.cmbTopic, first(1))
         form.rtfSummary.Text = "Lost"
+        ' Another user removes the topic while it is shown.
+        Call New DradeTro.VelriNix.WebService_Pagination().DeleteTopic51(New DradeTro.VelriNix.TopicENT With {.TopicID = first(1)}, 173, 1, "")
+        form.btnSaveUpdate.PerformClick()
+        Assert.AreEqual("Error occured", Ui.LastMessage)
+        Ui.Messages.Clear()
+        ' Then the service cannot be reached at all.
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
         Dim closed = "http://127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port & "/WebService_Pagination.asmx"
