@@ -365,117 +365,7 @@ Public Class frmAddSummary
 #Region "Save Summary"
 
     Private Sub RemoveAttributes(ByRef nodes As HtmlNodeCollection)
-
-        Try
-            Dim i As Integer = 0
-            For i = 0 To nodes.Count - 1
-                ' Only align and style survive on ordinary elements. Text nodes and style elements
-                ' are left untouched.
-                If nodes(i).Name <> "img" And nodes(i).Name <> "#text" And nodes(i).Name.ToLower <> "style" Then
-
-                    Dim attr As HtmlAttributeCollection = nodes(i).Clone.Attributes
-                    Dim length As Integer = attr.Count
-                    Dim c2 As Integer = 0
-                    Dim h As Integer = 0
-
-                    ' The loop runs over a cloned attribute list so its count stays fixed while
-                    ' attributes are removed from the live node. c2 is the live index: a removal
-                    ' leaves it in place and a kept attribute moves it on. For [class, align, id],
-                    ' class goes at 0, align stays at 0, then id goes at 1, leaving [align].
-                    For h = 0 To length - 1
-                        If Not attr(h).Name.ToLower = "align" And Not attr(h).Name.ToLower = "style" Then
-                            nodes(i).Attributes.RemoveAt(c2)
-                            c2 = c2 - 1
-                        End If
-                        c2 = c2 + 1
-                    Next
-
-                ElseIf nodes(i).Name = "img" Then
-                    ' Width and height are dropped explicitly here because the loop below keeps
-                    ' only align, style and src.
-                    nodes(i).Attributes.Remove("width")
-                    nodes(i).Attributes.Remove("height")
-                    Dim attr As HtmlAttributeCollection = nodes(i).Clone.Attributes
-                    Dim length As Integer = attr.Count
-                    Dim c2 As Integer = 0
-                    Dim h As Integer = 0
-
-                    For h = 0 To length - 1
-                        If Not attr(h).Name.ToLower = "align" And Not attr(h).Name.ToLower = "style" And Not attr(h).Name.ToLower = "src" Then
-                            nodes(i).Attributes.RemoveAt(c2)
-                            c2 = c2 - 1
-                        End If
-                        c2 = c2 + 1
-                    Next
-
-                    Dim path As String = ""
-                    Dim j As Integer = 0
-                    For j = 0 To nodes(i).Attributes.Count - 1
-                        If nodes(i).Attributes(j).Name = "src" Then
-                            path = nodes(i).Attributes(j).Value
-                            ' The extension is the text after the first dot of the second "/"
-                            ' segment, e.g. src "Tech_Summary_3_7_files/image001.png" gives "png".
-                            ' A src without "/" or "." throws here, and the save fails.
-                            Dim imgType As String = path.Split("/"c)(1).Split("."c)(1)
-
-                            ' Only images that exist as files under the HTML folder are uploaded
-                            ' and relinked. Any other src keeps its original value.
-                            If System.IO.File.Exists(htmlpath & "\\" & path) = True Then
-                                Dim ArrImage() As Byte = Nothing
-                                'Read image from temp folder
-                                Using fs As New System.IO.FileStream(htmlpath & "\\" & path, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                                    ' The whole image is read into memory, and CInt limits the
-                                    ' length to Integer range.
-                                    ReDim ArrImage(CInt(fs.Length) - 1)
-                                    fs.Read(ArrImage, 0, CInt(fs.Length))
-                                End Using
-                                'Upload on webserver
-                                Dim imgsavepath As String = imagepath
-                                If Not IO.Directory.Exists(imgsavepath) Then
-                                    IO.Directory.CreateDirectory(imgsavepath) 'for save image on batchimages buffer
-                                End If
-                                ' imgNo counts across the whole document and is reset only at the
-                                ' start of SaveUpdateSummary, so every image in one save gets its
-                                ' own name. For example, the first png of Tech_Summary_3_7 becomes
-                                ' Tech_Summary_3_71.png.
-                                imgNo = imgNo + 1
-                                'Save image in buffer
-                                Dim imgBufferPath As String = imgsavepath & "\\" & strFileName & imgNo & "." & imgType
-                                Dim stream As New IO.MemoryStream(ArrImage)
-
-                                'Upload image
-                                Dim ws As New VelriNix.WebService_Pagination
-                                ' The server path and the local buffer copy share one file name.
-                                ' The local copy disappears when SaveUpdateSummary deletes the
-                                ' image folder in its Finally.
-                                ws.UploadImage(ArrImage, "/Images/" & common.collegeStreamShortName & "/" & strFileName & imgNo & "." & imgType)
-
-
-                                'Save file in buffer also
-                                Dim stream1 As New IO.FileStream(imgBufferPath, IO.FileMode.Create)
-                                stream.WriteTo(stream1)
-                                stream.Close()
-                                stream1.Close()
-                                ' The src is rewritten to the uploaded path, so the stored HTML
-                                ' points at the server copy rather than the temporary file.
-                                nodes(i).Attributes(j).Value = "/Images/" & common.collegeStreamShortName & "/" & strFileName & imgNo & "." & imgType
-
-                            End If
-                        End If
-                    Next
-                End If
-
-
-                ' Recursion applies the same cleanup to every descendant.
-                If nodes(i).HasChildNodes Then
-                    RemoveAttributes(nodes(i).ChildNodes)
-                End If
-
-            Next
-
-        Catch ex As Exception
-            Throw
-        End Try
+        common.RemoveAttributes(nodes, htmlpath, imagepath, strFileName, imgNo)
     End Sub
     Public Sub SaveRTFFileName(ByVal richText As String, ByVal rtfFileName As String)
         Try
@@ -565,7 +455,6 @@ Public Class frmAddSummary
                     End With
                 Catch ex As Exception
                     ' A failed conversion is thrown, so no summary is saved without its HTML.
-                    isSave = False
                     Throw
                 Finally
                     If docrtf IsNot Nothing Then docrtf.Close()

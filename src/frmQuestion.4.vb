@@ -200,7 +200,6 @@ Partial Public Class frmQuestion
 
 
                     Catch ed As Exception
-                        dataExists = False
                         Throw
                     Finally
                         ' The opened document is closed in every case so it does not stay open in

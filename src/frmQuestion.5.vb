@@ -405,7 +405,6 @@ Partial Public Class frmQuestion
                         isConvert = True
 
                     Catch ex As Exception
-                        isConvert = False
                         Throw
                     Finally
                         'Close the opened Word document, but leave the Word application open.
