@@ -241,20 +241,20 @@ Module common
             Dim abPath As String = "UserFiles"
             Dim name As String = System.IO.Path.GetFileNameWithoutExtension(fileName)
             Dim savePath As String = fullPath
-            Dim savePath2 As String = abPath + "/" + name + IO.Path.GetExtension(fileName)
-            Dim savePath1 As String = fullPath + "/" + name + IO.Path.GetExtension(fileName)
+            Dim relativePath As String = abPath + "/" + name + IO.Path.GetExtension(fileName)
+            Dim fullFilePath As String = fullPath + "/" + name + IO.Path.GetExtension(fileName)
 
             If Not IO.Directory.Exists(savePath) Then
                 IO.Directory.CreateDirectory(savePath)
             End If
 
             Dim ms As New IO.MemoryStream(fileBytes)
-            Dim fs As New IO.FileStream(savePath1, IO.FileMode.Create)
+            Dim fs As New IO.FileStream(fullFilePath, IO.FileMode.Create)
             ms.WriteTo(fs)
             ms.Close()
             fs.Close()
 
-            Return savePath2
+            Return relativePath
 
         Catch ex As Exception
         End Try
@@ -331,7 +331,7 @@ Module common
                         imgName = nodes(i).Attributes(k).Value
                         ' Expects src as "folder/name.ext". For example, "x_files/image001.png"
                         ' gives "png". A src with no "/" or no "." throws here.
-                        Dim imageFileName As String = imgName.Split("/"c)(1).Split("."c)(1)
+                        Dim imageExtension As String = imgName.Split("/"c)(1).Split("."c)(1)
                         ' If the file is not under htmlpath, src is left as it was and nothing is
                         ' uploaded.
                         If File.Exists(htmlpath & "\\" & imgName) Then
@@ -351,17 +351,17 @@ Module common
                             imgNo = imgNo + 1
                             ' There is no separator before imgNo. For example, strFileName
                             ' "Tech_E_5_1_2_9" with imgNo 3 gives "Tech_E_5_1_2_93.png".
-                            Dim ImageFilepath As String = pathString & "\\" & strFileName & imgNo & "." & imageFileName
+                            Dim ImageFilepath As String = pathString & "\\" & strFileName & imgNo & "." & imageExtension
                             Dim ms As New MemoryStream(data)
                             Dim objAdmin As New VelriNix.WebService_Pagination
                             ' The upload path and the rewritten src on the next lines are built
                             ' the same way, so the saved HTML points at the uploaded copy.
-                            objAdmin.UploadImage(data, "/Images/" & common.collegeStreamShortName & "/" & strFileName & imgNo & "." & imageFileName)
+                            objAdmin.UploadImage(data, "/Images/" & common.collegeStreamShortName & "/" & strFileName & imgNo & "." & imageExtension)
                             Dim fs As FileStream = New FileStream(ImageFilepath, FileMode.Create)
                             ms.WriteTo(fs)
                             ms.Close()
                             fs.Close()
-                            nodes(i).Attributes(k).Value = "/Images/" & common.collegeStreamShortName & "/" & strFileName & imgNo & "." & imageFileName
+                            nodes(i).Attributes(k).Value = "/Images/" & common.collegeStreamShortName & "/" & strFileName & imgNo & "." & imageExtension
                         End If
                     End If
                 Next

@@ -4,7 +4,7 @@ Public Class frmAddSummary
     Public sid As Integer '29 Dec 2011
     Public tid As Integer
     Public qid As Integer
-    Public jk As Integer
+    Public questionUniqueID As Integer
     ''' <summary>
     ''' 1 means the stream section and 2 means general aptitude. It selects the data loaded for
     ''' subjects, topics and summaries, and the file-name prefix.
@@ -187,18 +187,18 @@ Public Class frmAddSummary
 
     Private Sub GetTopicData(ByVal sender As Object, ByVal e As WaitWindowEventArgs) '05 Jan 2012
         Try
-            Dim b As Boolean = False
+            Dim isCached As Boolean = False
             Dim i As Integer = 0
             For i = 0 To ds.Tables.Count - 1
                 ' Topic tables are cached in ds under the subject's display text, so each subject
                 ' is fetched once per form. Subjects with the same display name share one cached
                 ' table.
                 If ds.Tables(i).TableName = cmbSubject.Text Then
-                    b = True
+                    isCached = True
                     Exit For
                 End If
             Next
-            If b = False Then
+            If isCached = False Then
 
                 Dim ws As New VelriNix.WebService_Pagination
                 dtTopic = ws.GetAllTopicsBySubjectAndGroupID51(common.collegeID, Convert.ToInt32(cmbSubject.SelectedValue), common.userID, common.isIndividual, common.pgroupID, common.isDefaultGroup, section, common.collegeStreamID, common.key)
@@ -415,11 +415,11 @@ Public Class frmAddSummary
             End If
 
 
-            Dim rtfChildNode As String = ""
-            Dim htmlChildNode As String = ""
+            Dim summaryRtf As String = ""
+            Dim summaryHtml As String = ""
             Dim summaryType As String = ""
 
-            rtfChildNode = rtfSummary.Rtf
+            summaryRtf = rtfSummary.Rtf
 
             If section = 1 Then
                 summaryType = "Tech_Summary_"
@@ -437,7 +437,7 @@ Public Class frmAddSummary
             ' leftover file from a run that failed to delete would be reused instead of the
             ' current text.
             If Not System.IO.File.Exists(rtfPath & "\\" & strFileName & ".rtf") Then
-                SaveRTFFileName(rtfChildNode, rtfPath & "\\" & strFileName & ".rtf")
+                SaveRTFFileName(summaryRtf, rtfPath & "\\" & strFileName & ".rtf")
             End If
 
             Dim isSave As Boolean = True
@@ -465,27 +465,27 @@ Public Class frmAddSummary
                 Dim doc As New HtmlDocument
                 doc.Load(htmlpath & "\\" & strFileName & ".html")
 
-                Dim tbl As HtmlAgilityPack.HtmlNode = doc.DocumentNode.SelectSingleNode("/html/body")
+                Dim bodyNode As HtmlAgilityPack.HtmlNode = doc.DocumentNode.SelectSingleNode("/html/body")
                 Dim rr As Integer = 0
                 ' Only div children of body add to the stored HTML. Any other top-level nodes are
                 ' dropped.
-                For rr = 0 To tbl.ChildNodes.Count - 1
-                    If tbl.ChildNodes(rr).Name = "div" Then
-                        If tbl.ChildNodes(rr).HasChildNodes Then
-                            RemoveAttributes(tbl.ChildNodes(rr).ChildNodes)
+                For rr = 0 To bodyNode.ChildNodes.Count - 1
+                    If bodyNode.ChildNodes(rr).Name = "div" Then
+                        If bodyNode.ChildNodes(rr).HasChildNodes Then
+                            RemoveAttributes(bodyNode.ChildNodes(rr).ChildNodes)
                         End If
                         ' The removal matches only this exact empty-paragraph markup.
-                        htmlChildNode = htmlChildNode & tbl.ChildNodes(rr).InnerHtml.ToString.Replace("<p><span>&nbsp;</span></p>", "")
+                        summaryHtml = summaryHtml & bodyNode.ChildNodes(rr).InnerHtml.ToString.Replace("<p><span>&nbsp;</span></p>", "")
                     End If
                 Next
 
             End If
 
-            Dim gt As New VelriNix.WebService_Pagination
+            Dim ws As New VelriNix.WebService_Pagination
 
             ' The returned value decides the message in btnSaveUpdate_Click: 1 shows "saved",
             ' another positive value "updated", and 0 or less an error.
-            isSuccess = gt.InsertUpdateSummaryV2(subjectID, topicID, rtfChildNode, htmlChildNode, counter, common.isIndividual, section, common.collegeStreamID, common.key)
+            isSuccess = ws.InsertUpdateSummaryV2(subjectID, topicID, summaryRtf, summaryHtml, counter, common.isIndividual, section, common.collegeStreamID, common.key)
         Catch ex As Exception
             Throw
         Finally

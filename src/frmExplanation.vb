@@ -11,7 +11,7 @@ Public Class frmExplanation
     Public sid As Integer
     Public tid As Integer
     Public qid As Integer
-    Public jk As Integer
+    Public questionUniqueID As Integer
     Public section As Integer
     ''' <summary>
     ''' Set by UpdateExplanation inside WaitWindow and read by btnUpdate_Click once WaitWindow.Show
@@ -123,12 +123,12 @@ Public Class frmExplanation
         Try
             Dim explanationENT As New VelriNix.QuestionExplainationENT
             explanationENT.QuestionNo = qid
-            explanationENT.QuestionUniqueID = jk
+            explanationENT.QuestionUniqueID = questionUniqueID
             explanationENT.SubjectID = sid
             explanationENT.TopicID = tid
             explanationENT.Explanation = rtfExplanation.Rtf.Trim
             explanationENT.Section = section
-            Dim WebService_Pagination As New VelriNix.WebService_Pagination
+            Dim ws As New VelriNix.WebService_Pagination
 
             ' All three working folders are passed to common.DeleteDirectory in Finally.
             rtfPath = My.Application.Info.DirectoryPath + "\\Rtf"
@@ -149,9 +149,9 @@ Public Class frmExplanation
             ' Section 2 gets the "Apt_E_" prefix and every other section gets "Tech_E_". The same
             ' name is used for the .rtf, the .html and the image names.
             If section = 2 Then
-                strFileName = "Apt_E_" + qid.ToString + "_" + sid.ToString + "_" + tid.ToString + "_" + jk.ToString
+                strFileName = "Apt_E_" + qid.ToString + "_" + sid.ToString + "_" + tid.ToString + "_" + questionUniqueID.ToString
             Else
-                strFileName = "Tech_E_" + qid.ToString + "_" + sid.ToString + "_" + tid.ToString + "_" + jk.ToString
+                strFileName = "Tech_E_" + qid.ToString + "_" + sid.ToString + "_" + tid.ToString + "_" + questionUniqueID.ToString
             End If
 
             ' An existing .rtf with this name is reused as it is, not rewritten from the editor.
@@ -178,7 +178,7 @@ Public Class frmExplanation
                     convert = True
                 Catch ex As Exception
                     convert = False
-                    Dim result As Integer = WebService_Pagination.InsertTAAppError(Me.Name, ex.Message, common.userID, "UpdateExplanation", common.collegeStreamID)
+                    Dim result As Integer = ws.InsertTAAppError(Me.Name, ex.Message, common.userID, "UpdateExplanation", common.collegeStreamID)
                     Throw
                 Finally
                     If MS_doc IsNot Nothing Then MS_doc.Close()
@@ -204,8 +204,8 @@ Public Class frmExplanation
                         explanationENT.HTMLExplanation = CStr(strContent)
                         ' The HTML is saved only after the RTF save returns a positive value, and
                         ' both must be positive for success.
-                        If WebService_Pagination.UpdateExplanation(explanationENT, common.collegeStreamID, common.key) > 0 Then
-                            If WebService_Pagination.UpdateHTMLExplanation(explanationENT, common.collegeStreamID, common.key) > 0 Then
+                        If ws.UpdateExplanation(explanationENT, common.collegeStreamID, common.key) > 0 Then
+                            If ws.UpdateHTMLExplanation(explanationENT, common.collegeStreamID, common.key) > 0 Then
                                 isSuccess = True
                             Else
                                 isSuccess = False
@@ -219,9 +219,9 @@ Public Class frmExplanation
         Catch ex As Exception
             Dim objAdmin As New VelriNix.WebService_Pagination
             ' On any error while saving a new explanation, if the server reports that one now
-            ' exists for jk and section, the error is swallowed and treated as success. Otherwise
-            ' it is logged and rethrown.
-            If btnUpdate.Text.ToLower = "save" AndAlso objAdmin.checkExplnInsertOrNot(jk, section, common.collegeStreamID) Then
+            ' exists for questionUniqueID and section, the error is swallowed and treated as
+            ' success. Otherwise it is logged and rethrown.
+            If btnUpdate.Text.ToLower = "save" AndAlso objAdmin.checkExplnInsertOrNot(questionUniqueID, section, common.collegeStreamID) Then
                 isSuccess = True
             End If
             If isSuccess = False Then

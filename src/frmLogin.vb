@@ -220,8 +220,8 @@ Public Class frmLogin
 
     Private Sub CheckAuthentication(ByVal sender As System.Object, ByVal e As WaitWindowEventArgs)
         Try
-            Dim objws2 As New VelriNix.WebService_Pagination
-            e.Result = objws2.GetUserDetails7(Trim(txtUserName.Text), Trim(txtPassword.Text))
+            Dim objWS As New VelriNix.WebService_Pagination
+            e.Result = objWS.GetUserDetails7(Trim(txtUserName.Text), Trim(txtPassword.Text))
         Catch ex As Exception
             Throw
 

@@ -8,12 +8,12 @@ Partial Public Class frmQuestion
     Inherits System.Windows.Forms.Form
 
     Private Sub EnableNavigationButtons()
-        If RowCount > 0 Then
+        If questionIndex > 0 Then
             btnFirst.Enabled = True
             btnPrevious.Enabled = True
         End If
-        If RowCount >= 10 Then
-            If RowCount Mod 10 = 0 Then
+        If questionIndex >= 10 Then
+            If questionIndex Mod 10 = 0 Then
                 btnFirst.Enabled = False
                 btnPrevious.Enabled = False
             End If
@@ -22,8 +22,8 @@ Partial Public Class frmQuestion
         ' stay disabled.
         If dsFillterQuestions IsNot Nothing AndAlso dsFillterQuestions.Tables(cmbTopic.Text).Rows.Count - 1 > 0 Then
             ' The label must hold a number, or CDbl throws. Next and Last are disabled at the last
-            ' 0-based position, e.g. RowCount 25 of 26.
-            If RowCount = CDbl(lblQuestionTotalCount.Text) - 1 Then
+            ' 0-based position, e.g. questionIndex 25 of 26.
+            If questionIndex = CDbl(lblQuestionTotalCount.Text) - 1 Then
                 btnNext.Enabled = False
                 btnLast.Enabled = False
             Else
@@ -99,7 +99,7 @@ Partial Public Class frmQuestion
             End If
             ' The displayed number is captured here, before the label below is overwritten with
             ' the new question's number.
-            lblQcount = CInt(lblQuestionCount.Text)
+            previousQuestionNo = CInt(lblQuestionCount.Text)
             optgrpAnswer.Enabled = True
             btnAddNew.Enabled = False
             btnSave.Text = "Save"
@@ -114,25 +114,26 @@ Partial Public Class frmQuestion
                     lblQuestionCount.Text = dsFillterQuestions.Tables(cmbTopic.Text).Rows.Count + 1
                 Else
 
-                    ' Past ten questions, numbering follows the running total. RowCount
+                    ' Past ten questions, numbering follows the running total. questionIndex
                     ' becomes the new 0-based index, e.g. GTQuesCount 25 gives label 26 and
-                    ' RowCount 25.
+                    ' questionIndex 25.
                     lblQuestionCount.Text = GTQuesCount + 1
-                    RowCount = CDbl(lblQuestionCount.Text) - 1
+                    questionIndex = CDbl(lblQuestionCount.Text) - 1
                 End If
-                ' Both branches copy RowCount, and a negative RowCount leaves z unchanged.
-                If RowCount > 0 Then
-                    z = RowCount
-                ElseIf RowCount = 0 Then
-                    z = RowCount
+                ' Both branches copy questionIndex, and a negative questionIndex leaves
+                ' savedQuestionIndex unchanged.
+                If questionIndex > 0 Then
+                    savedQuestionIndex = questionIndex
+                ElseIf questionIndex = 0 Then
+                    savedQuestionIndex = questionIndex
                 End If
                 btnSave.Enabled = True
             Else
                 ' With no data loaded, numbering restarts at zero.
                 lblQuestionCount.Text = "0"
                 lblQuestionTotalCount.Text = "0"
-                RowCount = 0
-                z = RowCount
+                questionIndex = 0
+                savedQuestionIndex = questionIndex
             End If
         Catch ex As Net.WebException
             MsgBox("Oops...!!! We are unable to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
@@ -206,14 +207,14 @@ Partial Public Class frmQuestion
             ' The button caption selects the mode, compared case-insensitively. "Save" inserts and
             ' any other caption updates the current row.
             If btnSave.Text.ToLower = "save" Then
-                Dim result2 As Object = WaitWindow.Show(AddressOf InsertQuestion)
-                MsgBox(result2.ToString(), MsgBoxStyle.Information, GetMessageTitle)
+                Dim result As Object = WaitWindow.Show(AddressOf InsertQuestion)
+                MsgBox(result.ToString(), MsgBoxStyle.Information, GetMessageTitle)
                 ' Success is detected by comparing the exact message text returned from
                 ' InsertQuestion, so changing that text stops the post-insert steps from running.
-                If result2.ToString() = "New Question Added Successfully" Then
-                    ' RowCount takes the old total before the increment, so it points at the new
-                    ' question, e.g. 25 existing questions give RowCount 25 and a total of 26.
-                    RowCount = GTQuesCount
+                If result.ToString() = "New Question Added Successfully" Then
+                    ' questionIndex takes the old total before the increment, so it points at the new
+                    ' question, e.g. 25 existing questions give questionIndex 25 and a total of 26.
+                    questionIndex = GTQuesCount
                     GTQuesCount = GTQuesCount + 1
                     lblQuestionTotalCount.Text = CStr(GTQuesCount)
                     btnSave.Enabled = False
@@ -230,7 +231,7 @@ Partial Public Class frmQuestion
                     frmExplanation.sid = CInt(cmbSubject.SelectedValue.ToString())
                     frmExplanation.tid = CInt(cmbTopic.SelectedValue.ToString())
                     frmExplanation.qid = qid
-                    frmExplanation.jk = questionUniqueID
+                    frmExplanation.questionUniqueID = questionUniqueID
                     frmExplanation.section = section
                     frmExplanation.btnUpdate.Text = "Save"
                     frmExplanation.btnUpdate.Enabled = True
@@ -240,16 +241,16 @@ Partial Public Class frmQuestion
                 End If
             Else
 
-                ' Rows(RowCount Mod 10) maps the absolute 0-based position to a row of the loaded
-                ' table, e.g. RowCount 23 reads row 3. A counter of 1 blocks every user type above
+                ' Rows(questionIndex Mod 10) maps the absolute 0-based position to a row of the loaded
+                ' table, e.g. questionIndex 23 reads row 3. A counter of 1 blocks every user type above
                 ' 0 except 19.
-                If dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)("counter").ToString = 1 And userTypeID > 0 And userTypeID <> 19 Then
+                If dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)("counter").ToString = 1 And userTypeID > 0 And userTypeID <> 19 Then
                     MsgBox("You do not have permission to remove this question", MsgBoxStyle.Information, GetMessageTitle)
                     Exit Sub
                 End If
                 Dim uid As Long
-                If Not IsDBNull(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)("UserID")) Then
-                    uid = Convert.ToInt64(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)("UserID"))
+                If Not IsDBNull(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)("UserID")) Then
+                    uid = Convert.ToInt64(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)("UserID"))
                 Else
                     uid = 0
                 End If
@@ -260,11 +261,12 @@ Partial Public Class frmQuestion
                     MsgBox(result.ToString(), MsgBoxStyle.Information, GetMessageTitle)
                     ' As with insert, success depends on this exact returned message.
                     If result.ToString() = "Question updated successfully" Then
-                        ' z is the row within the loaded table. Below ten it equals RowCount.
-                        If RowCount < 10 Then
-                            z = RowCount
+                        ' savedQuestionIndex is the row within the loaded table. Below ten it equals
+                        ' questionIndex.
+                        If questionIndex < 10 Then
+                            savedQuestionIndex = questionIndex
                         Else
-                            z = RowCount Mod 10
+                            savedQuestionIndex = questionIndex Mod 10
                         End If
                         btnExplanation.Enabled = True
                         RadioButtonDisable()

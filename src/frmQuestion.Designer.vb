@@ -81,7 +81,7 @@ Partial Class frmQuestion
         Me.chkIsDemo = New System.Windows.Forms.CheckBox()
         Me.chkIsEnable = New System.Windows.Forms.CheckBox()
         Me.lMarks = New System.Windows.Forms.Label()
-        Me.cmbMarks = New System.Windows.Forms.TextBox()
+        Me.txtMarks = New System.Windows.Forms.TextBox()
         Me.lAddedby = New System.Windows.Forms.Label()
         Me.lnkAddedBy = New System.Windows.Forms.LinkLabel()
         Me.Label8 = New System.Windows.Forms.Label()
@@ -725,13 +725,13 @@ Partial Class frmQuestion
         Me.lMarks.Text = "Marks"
         Me.grpAction.Controls.Add(Me.lMarks)
         '
-        'cmbMarks
+        'txtMarks
         '
-        Me.cmbMarks.Location = New System.Drawing.Point(60, 135)
-        Me.cmbMarks.Name = "cmbMarks"
-        Me.cmbMarks.Size = New System.Drawing.Size(40, 20)
-        Me.cmbMarks.Text = "1"
-        Me.grpAction.Controls.Add(Me.cmbMarks)
+        Me.txtMarks.Location = New System.Drawing.Point(60, 135)
+        Me.txtMarks.Name = "txtMarks"
+        Me.txtMarks.Size = New System.Drawing.Size(40, 20)
+        Me.txtMarks.Text = "1"
+        Me.grpAction.Controls.Add(Me.txtMarks)
         '
         'lAddedby
         '
@@ -905,7 +905,7 @@ Partial Class frmQuestion
     Friend WithEvents txt_jkuh As System.Windows.Forms.TextBox
     Friend WithEvents grpAction As System.Windows.Forms.GroupBox
     Friend WithEvents chkIsDemo As System.Windows.Forms.CheckBox
-    Friend WithEvents cmbMarks As System.Windows.Forms.TextBox
+    Friend WithEvents txtMarks As System.Windows.Forms.TextBox
 
     Friend WithEvents lMarks As System.Windows.Forms.Label
     Friend WithEvents chkIsEnable As System.Windows.Forms.CheckBox

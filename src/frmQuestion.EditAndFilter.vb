@@ -95,7 +95,7 @@ Partial Public Class frmQuestion
                 frm.StartPosition = FormStartPosition.CenterParent
                 frm.sid = CInt(cmbSubject.SelectedValue.ToString())
                 frm.tid = CInt(cmbTopic.SelectedValue.ToString())
-                frm.jk = questionUniqueID
+                frm.questionUniqueID = questionUniqueID
                 frm.qid = qid
                 frm.section = section
                 frm.btnUpdate.Text = "Update"
@@ -118,15 +118,15 @@ Partial Public Class frmQuestion
             Dim ws As New VelriNix.WebService_Pagination
             ' The timeout is in milliseconds: 2000000 ms is about 33 minutes.
             ws.Timeout = 2000000
-            ' The topic table is indexed by RowCount Mod 10, so RowCount 23 reads row 3. Below 10
-            ' both branches read the same row. GetExplanation also sets questionUniqueID and qid,
-            ' which ShowExplanation passes to the explanation form after this runs.
-            If RowCount < 10 Then
-                questionUniqueID = Convert.ToInt64(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount)("jkuh"))
-                qid = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount)("roduc"))
+            ' The topic table is indexed by questionIndex Mod 10, so questionIndex 23 reads row 3.
+            ' Below 10 both branches read the same row. GetExplanation also sets questionUniqueID
+            ' and qid, which ShowExplanation passes to the explanation form after this runs.
+            If questionIndex < 10 Then
+                questionUniqueID = Convert.ToInt64(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex)("jkuh"))
+                qid = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex)("roduc"))
             Else
-                questionUniqueID = Convert.ToInt64(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)("jkuh"))
-                qid = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)("roduc"))
+                questionUniqueID = Convert.ToInt64(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)("jkuh"))
+                qid = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)("roduc"))
             End If
 
             e.Result = ws.GetExplanationByID51(questionUniqueID, section, collegeStreamID, key)
@@ -145,13 +145,13 @@ Partial Public Class frmQuestion
         Dim wordApplication As New Microsoft.Office.Interop.Word.Application()
 
         Try
-            Dim isPublished As Integer
+            Dim counter As Integer
             ' Only user types 0 and 19 save with Counter 1. All others save with 0.
             If userTypeID = 0 Or userTypeID = 19 Then
-                isPublished = 1
+                counter = 1
 
             Else
-                isPublished = 0
+                counter = 0
             End If
 
             Dim question As New VelriNix.QuestionENT
@@ -165,7 +165,7 @@ Partial Public Class frmQuestion
             question.Question = rtfQuestion.Rtf
             question.CollegeID = collegeID
 
-            question.Counter = isPublished
+            question.Counter = counter
             question.UserID = userID
             question.IsDemo = chkIsDemo.Checked
             question.IsEnable = chkIsEnable.Checked
@@ -246,8 +246,8 @@ Partial Public Class frmQuestion
             If chkIsNumeric.Checked = True Then
                 ' A numeric question keeps the correct option stored on the loaded row. If that
                 ' value is DBNull, CorrectAnswerOption is left unset.
-                If IsDBNull(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)("misu")) = False Then
-                    question.CorrectAnswerOption = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)("misu"))
+                If IsDBNull(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)("misu")) = False Then
+                    question.CorrectAnswerOption = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)("misu"))
 
                 End If
             Else
@@ -257,11 +257,11 @@ Partial Public Class frmQuestion
 
 
             question.Section = section
-            questionUniqueID = Convert.ToInt64(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)("jkuh"))
-            qid = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)("roduc"))
-            question.QuestionNo = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)("roduc"))
+            questionUniqueID = Convert.ToInt64(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)("jkuh"))
+            qid = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)("roduc"))
+            question.QuestionNo = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)("roduc"))
             question.QuestionUniqueID = questionUniqueID
-            question.Mark = Convert.ToInt32(cmbMarks.Text)
+            question.Mark = Convert.ToInt32(txtMarks.Text)
 
             ' IsPublic is 2 only for an enabled question marked for tests only. Every other case
             ' sends 1.
@@ -389,10 +389,10 @@ Partial Public Class frmQuestion
                     isConvert = False
                 End If
                 If File.Exists(htmlpath & "\\" & strFileName & ".html") = False Then
-                    Dim doc1 As Object = Nothing
+                    Dim wordDocument As Object = Nothing
 
                     Try
-                        doc1 = wordApplication.Documents.Open(rtfPath & "\\" & strFileName & ".rtf", [ReadOnly]:=Missing.Value, _
+                        wordDocument = wordApplication.Documents.Open(rtfPath & "\\" & strFileName & ".rtf", [ReadOnly]:=Missing.Value, _
                                                                 ConfirmConversions:=Missing.Value, AddToRecentFiles:=Missing.Value, PasswordDocument:=Missing.Value, _
                                                                 PasswordTemplate:=Missing.Value, Revert:=Missing.Value, WritePasswordDocument:=Missing.Value, _
                                                                 WritePasswordTemplate:=Missing.Value, Format:=Microsoft.Office.Interop.Word.WdOpenFormat.wdOpenFormatRTF, _
@@ -400,7 +400,7 @@ Partial Public Class frmQuestion
                                                                 NoEncodingDialog:=Missing.Value)
 
 
-                        doc1.SaveAs(htmlpath & "\\" & strFileName & ".html", FileFormat:=Microsoft.Office.Interop.Word.WdSaveFormat.wdFormatFilteredHTML, AddBiDiMarks:=True)
+                        wordDocument.SaveAs(htmlpath & "\\" & strFileName & ".html", FileFormat:=Microsoft.Office.Interop.Word.WdSaveFormat.wdFormatFilteredHTML, AddBiDiMarks:=True)
 
                         isConvert = True
 
@@ -408,7 +408,7 @@ Partial Public Class frmQuestion
                         Throw
                     Finally
                         'Close the opened Word document, but leave the Word application open.
-                        If doc1 IsNot Nothing Then doc1.Close()
+                        If wordDocument IsNot Nothing Then wordDocument.Close()
 
                     End Try
                 End If
@@ -433,8 +433,8 @@ Partial Public Class frmQuestion
 
                             ' The match is exact, so it removes only empty paragraphs that carry
                             ' no attributes at this point. Keep it after RemoveAttributes.
-                            Dim nodes As String = xBodyNode.ChildNodes(k).InnerHtml.ToString().Replace("<p><span>&nbsp;</span></p>", "")
-                            body = body & nodes
+                            Dim divHtml As String = xBodyNode.ChildNodes(k).InnerHtml.ToString().Replace("<p><span>&nbsp;</span></p>", "")
+                            body = body & divHtml
 
                             If i = 0 Then
                                 question.HtmlQuestion = body
@@ -681,9 +681,9 @@ Partial Public Class frmQuestion
 
                 End If
 
-                ' RowCount is reset so the Mod 10 lookups start at the first row of the rebuilt
+                ' questionIndex is reset so the Mod 10 lookups start at the first row of the rebuilt
                 ' table.
-                RowCount = 0
+                questionIndex = 0
 
             End If
 

@@ -109,8 +109,8 @@ Partial Public Class frmQuestion
             Else
                 objQuestionENT.IsPublic = 1
             End If
-            objQuestionENT.Mark = cmbMarks.Text
-            Dim k As String = ""
+            objQuestionENT.Mark = txtMarks.Text
+            Dim fileNamePrefix As String = ""
             Dim content As String = ""
             Dim q As String = ""
             Dim a1 As String = ""
@@ -120,65 +120,65 @@ Partial Public Class frmQuestion
             Dim a5 As String = ""
             Dim p As String = ""
             ' Seven passes over the rich-text parts: 0 is the question, 1 to 5 are the answers and
-            ' 6 is the paragraph. When a part is skipped, content and k keep the previous pass's
-            ' values, so that part is converted again under a new name. Its HTML is then thrown
-            ' away, because the assignment below checks the same flags.
+            ' 6 is the paragraph. When a part is skipped, content and fileNamePrefix keep the
+            ' previous pass's values, so that part is converted again under a new name. Its HTML is
+            ' then thrown away, because the assignment below checks the same flags.
             For iCnt As Integer = 0 To 6
                 imgNo = 0
                 If section = 1 Then
                     If iCnt = 0 Then
                         content = rtfQuestion.Rtf
-                        k = "Tech_Q_"
+                        fileNamePrefix = "Tech_Q_"
                     ElseIf iCnt = 1 Then
                         content = rtfAnswer1.Rtf
-                        k = "Tech_A1_"
+                        fileNamePrefix = "Tech_A1_"
                     ElseIf iCnt = 2 Then
                         content = rtfAnswer2.Rtf
-                        k = "Tech_A2_"
+                        fileNamePrefix = "Tech_A2_"
                     ElseIf iCnt = 3 Then
                         content = rtfAnswer3.Rtf
-                        k = "Tech_A3_"
+                        fileNamePrefix = "Tech_A3_"
                     ElseIf iCnt = 4 Then
                         content = rtfAnswer4.Rtf
-                        k = "Tech_A4_"
+                        fileNamePrefix = "Tech_A4_"
                     ElseIf iCnt = 5 Then
                         content = rtfAnswer5.Rtf
-                        k = "Tech_A5_"
+                        fileNamePrefix = "Tech_A5_"
                     End If
                 Else
                     If iCnt = 0 Then
                         content = rtfQuestion.Rtf
-                        k = "Apt_Q_"
+                        fileNamePrefix = "Apt_Q_"
                     ElseIf iCnt = 1 Then
                         content = rtfAnswer1.Rtf
-                        k = "Apt_A1_"
+                        fileNamePrefix = "Apt_A1_"
                     ElseIf iCnt = 2 Then
                         content = rtfAnswer2.Rtf
-                        k = "Apt_A2_"
+                        fileNamePrefix = "Apt_A2_"
                     ElseIf iCnt = 3 Then
                         content = rtfAnswer3.Rtf
-                        k = "Apt_A3_"
+                        fileNamePrefix = "Apt_A3_"
                     ElseIf iCnt = 4 Then
                         content = rtfAnswer4.Rtf
-                        k = "Apt_A4_"
+                        fileNamePrefix = "Apt_A4_"
                     ElseIf iCnt = 5 Then
                         If chkIsFifth.Checked Then
 
                             content = rtfAnswer5.Rtf
-                            k = "Apt_A5_"
+                            fileNamePrefix = "Apt_A5_"
                         End If
                     End If
                 End If
                 If iCnt = 6 Then
                     If chkisCDQ.Checked Then
                         content = rtfParagraph.Rtf
-                        k = "Paragraph_"
+                        fileNamePrefix = "Paragraph_"
                     End If
                 End If
-                ' A new GUID makes every name unique. With k "Tech_Q_", subject 3 and topic 7 the
-                ' name is "Tech_Q__3_7_<guid>". So the File.Exists checks below find nothing and
-                ' every part is written and converted.
-                strFileName = k & "_" & objQuestionENT.SubjectID & "_" & objQuestionENT.TopicID & "_" & Guid.NewGuid.ToString
+                ' A new GUID makes every name unique. With fileNamePrefix "Tech_Q_", subject 3 and
+                ' topic 7 the name is "Tech_Q__3_7_<guid>". So the File.Exists checks below find
+                ' nothing and every part is written and converted.
+                strFileName = fileNamePrefix & "_" & objQuestionENT.SubjectID & "_" & objQuestionENT.TopicID & "_" & Guid.NewGuid.ToString
                 If Not File.Exists(rtfPath & "\\" & strFileName & ".rtf") Then
                     Me.SaveRTFFileName(content, rtfPath & "\\" & strFileName & ".rtf")
                 End If
@@ -400,10 +400,11 @@ Partial Public Class frmQuestion
                 Me.questionUniqueID = Convert.ToInt32(dt.Rows(0)("jkuh"))
                 subjectID = Convert.ToInt32(dt.Rows(0)("erfo"))
                 topicID = Convert.ToInt32(dt.Rows(0)("grasi"))
-                ' RowCount takes the previous z, then z becomes the index of the last filtered
-                ' row. For example, 5 rows after the add gives z = 4.
-                RowCount = z
-                z = dsFillterQuestions.Tables(cmbTopic.Text).Rows.Count - 1
+                ' questionIndex takes the previous savedQuestionIndex, then savedQuestionIndex becomes
+                ' the index of the last filtered row. For example, 5 rows after the add gives
+                ' savedQuestionIndex = 4.
+                questionIndex = savedQuestionIndex
+                savedQuestionIndex = dsFillterQuestions.Tables(cmbTopic.Text).Rows.Count - 1
                 e.Result = "New Question Added Successfully"
 
             Else
@@ -431,18 +432,18 @@ Partial Public Class frmQuestion
 
 
     ''' <summary>
-    ''' Deletes the question at the row picked from RowCount, first on the service and then in both
+    ''' Deletes the question at the row picked from questionIndex, first on the service and then in both
     ''' local data sets.
     ''' </summary>
     Private Sub DeleteQuestion(sender As Object, e As WaitWindowEventArgs)
         Try
 
-            ' Maps RowCount to a row index in the filtered table. For example, 7 gives 7, 10 gives
+            ' Maps questionIndex to a row index in the filtered table. For example, 7 gives 7, 10 gives
             ' 0 and 23 gives 3.
-            Dim c As Long = RowCount Mod 10
+            Dim rowIndex As Long = questionIndex Mod 10
             Dim objQuestionENT As New VelriNix.QuestionENT
-            objQuestionENT.QuestionUniqueID = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(c)("jkuh"))
-            objQuestionENT.QuestionNo = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(c)("roduc"))
+            objQuestionENT.QuestionUniqueID = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(rowIndex)("jkuh"))
+            objQuestionENT.QuestionNo = Convert.ToInt32(dsFillterQuestions.Tables(cmbTopic.Text).Rows(rowIndex)("roduc"))
             objQuestionENT.SubjectID = cmbSubject.SelectedValue
             objQuestionENT.TopicID = cmbTopic.SelectedValue
             objQuestionENT.Section = section
@@ -454,21 +455,21 @@ Partial Public Class frmQuestion
                 e.Result = "Question Deleted Successfully"
                 If Not dsQuestions Is Nothing AndAlso dsQuestions.Tables.Count > 0 Then
                     Dim dr() As DataRow
-                    ' This reads row c's jkuh before RemoveAt below drops that row, so the order
+                    ' This reads row rowIndex's jkuh before RemoveAt below drops that row, so the order
                     ' of these steps matters. Matching rows in dsQuestions are deleted through
                     ' DataRow.Delete.
-                    dr = dsQuestions.Tables(cmbTopic.Text).Select("jkuh=" & dsFillterQuestions.Tables(cmbTopic.Text).Rows(c)("jkuh"))
+                    dr = dsQuestions.Tables(cmbTopic.Text).Select("jkuh=" & dsFillterQuestions.Tables(cmbTopic.Text).Rows(rowIndex)("jkuh"))
                     Dim i As Integer
                     For i = 0 To dr.Length - 1
                         dr(i).Delete()
                     Next
                 End If
-                dsFillterQuestions.Tables(cmbTopic.Text).Rows.RemoveAt(c)
-                ' RowCount is lowered only when the deleted index was above 0.
-                If c > 0 Then
-                    RowCount = RowCount - 1
+                dsFillterQuestions.Tables(cmbTopic.Text).Rows.RemoveAt(rowIndex)
+                ' questionIndex is lowered only when the deleted index was above 0.
+                If rowIndex > 0 Then
+                    questionIndex = questionIndex - 1
                 End If
-                z = RowCount
+                savedQuestionIndex = questionIndex
                 ' The label text is read as a number and lowered by one.
                 lblQuestionTotalCount.Text = CDbl(lblQuestionTotalCount.Text) - 1
             Else

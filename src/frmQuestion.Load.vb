@@ -127,8 +127,8 @@ Partial Public Class frmQuestion
 
     Private Sub FillSubject()
         Try
-            sgs = New DataSet
-            sgs.Tables.Clear()
+            dsSubject = New DataSet
+            dsSubject.Tables.Clear()
             ' Clone copies only the schema, so the placeholder row with ID 0 is added first.
             ' ImportRow then copies each real subject with its values.
             Dim dtSubject1 As DataTable = dtSubject.Clone()
@@ -140,8 +140,8 @@ Partial Public Class frmQuestion
             For Each row As DataRow In dtSubject.Rows
                 dtSubject1.ImportRow(row)
             Next
-            sgs.Tables.Add(dtSubject1)
-            combinding = New BindingSource(sgs, "Subject")
+            dsSubject.Tables.Add(dtSubject1)
+            combinding = New BindingSource(dsSubject, "Subject")
             ' With ascending IDs, the ID 0 placeholder leads the list when every real ID is
             ' greater.
             combinding.Sort = "SubjectID"

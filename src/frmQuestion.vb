@@ -50,7 +50,7 @@ Partial Public Class frmQuestion
     Friend WithEvents grpQuestionNo As System.Windows.Forms.GroupBox
     Friend WithEvents cmbQuesCount As System.Windows.Forms.ComboBox
 
-    Dim sgs As New Data.DataSet
+    Dim dsSubject As New Data.DataSet
     ''' <summary>
     ''' No BindingSource is created here. It stays Nothing until assigned, and any use before then
     ''' throws NullReferenceException.
@@ -79,8 +79,8 @@ Partial Public Class frmQuestion
     ''' </summary>
     Public dsFillterQuestions As New Data.DataSet
     Public dsQuestions As New Data.DataSet
-    Public RowCount As Integer
-    Public z As Integer
+    Public questionIndex As Integer
+    Public savedQuestionIndex As Integer
 
     ''' <summary>
     ''' This is a Long, while qid, subID and topcID are Integers. Converting a value above
@@ -92,7 +92,7 @@ Partial Public Class frmQuestion
     Private totalQues As Integer
     Private ds As New DataSet
     ''' <summary>
-    ''' These tables are also Nothing until assigned. Only ds, sgs and the two public DataSets are
+    ''' These tables are also Nothing until assigned. Only ds, dsSubject and the two public DataSets are
     ''' created with the form.
     ''' </summary>
     Private dtSubject As DataTable
@@ -111,7 +111,7 @@ Partial Public Class frmQuestion
     Private topcID As Integer = 0
     Private strQuesCount As String = ""
     Private GTQuesCount As Integer = 0
-    Private lblQcount As Integer = 0
+    Private previousQuestionNo As Integer = 0
 
     ''' <summary>
     ''' InitializeComponent must run before any control field is used. Until it returns, every
@@ -185,7 +185,7 @@ Partial Public Class frmQuestion
     End Sub
 
     ''' <summary>
-    ''' Loads the page of ten that holds RowCount into both data sets, under a table named after
+    ''' Loads the page of ten that holds questionIndex into both data sets, under a table named after
     ''' the topic, and the topic's total into GTQuesCount.
     ''' </summary>
     Private Sub GetQuestionData(ByVal sender As Object, ByVal e As WaitWindowEventArgs)
@@ -198,7 +198,7 @@ Partial Public Class frmQuestion
             objQuestionENT.UserID = userID
             Dim ws As New VelriNix.WebService_Pagination
             GTQuesCount = CInt(ws.GetAllAddEditQuestionsByGroupID51Count(objQuestionENT, collegeStreamID, isIndividual, userTypeID, pgroupID, isDefaultGroup, pGroupOwnerID, section, key))
-            Dim startRow As Integer = (RowCount \ 10) * 10 + 1
+            Dim startRow As Integer = (questionIndex \ 10) * 10 + 1
             Dim dt As DataTable = ws.GetAllAddEditQuestionsByGroupID51(objQuestionENT, collegeStreamID, isIndividual, userTypeID, pgroupID, isDefaultGroup, pGroupOwnerID, section, key, startRow, startRow + 9)
             dt.TableName = cmbTopic.Text
             dsQuestions.Tables.Clear()
@@ -222,7 +222,7 @@ Partial Public Class frmQuestion
         Dim isFiltered As Boolean = Not (rdbAll.Checked And cmbMarkTypes.SelectedIndex = 0)
         If cmbTopic.SelectedIndex > 0 AndAlso Not isFiltered AndAlso (dsQuestions.Tables.Count = 0 OrElse dsQuestions.Tables(0).Rows.Count <= position Mod 10 _
                                    OrElse position \ 10 <> (CInt(dsQuestions.Tables(0).Rows(0)("rowNo")) - 1) \ 10) Then
-            RowCount = position
+            questionIndex = position
             Control.CheckForIllegalCrossThreadCalls = False
             WaitWindow.Show(AddressOf GetQuestionData)
             Control.CheckForIllegalCrossThreadCalls = True
@@ -234,8 +234,8 @@ Partial Public Class frmQuestion
             Next
             bIsNewLoading = False
         End If
-        RowCount = position
-        If dsFillterQuestions.Tables.Contains(cmbTopic.Text) AndAlso dsFillterQuestions.Tables(cmbTopic.Text).Rows.Count > RowCount Mod 10 Then
+        questionIndex = position
+        If dsFillterQuestions.Tables.Contains(cmbTopic.Text) AndAlso dsFillterQuestions.Tables(cmbTopic.Text).Rows.Count > questionIndex Mod 10 Then
             ShowQuestion()
         Else
             ClearFields()
@@ -275,7 +275,7 @@ Partial Public Class frmQuestion
     End Sub
 
     Private Sub ShowQuestion()
-        Dim dr As DataRow = dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)
+        Dim dr As DataRow = dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)
         chkisCDQ.Checked = Convert.ToInt32(dr("IsPara")) = 1
         txt_ParaID.Text = Convert.ToString(dr("ParaID"))
         ShowRtf(rtfParagraph, dr("paraDetails"))
@@ -290,7 +290,7 @@ Partial Public Class frmQuestion
         txtNumericAnswer.Text = Convert.ToString(dr("AnswerNumeric"))
         txtNumericAnswerLower.Text = Convert.ToString(dr("NumAnswerLower"))
         txtNumericAnswerUpper.Text = Convert.ToString(dr("NumAnswerUpper"))
-        cmbMarks.Text = Convert.ToString(dr("Marks"))
+        txtMarks.Text = Convert.ToString(dr("Marks"))
         chkIsDemo.Checked = Convert.ToInt32(dr("IsDemo")) = 1
         chkIsEnable.Checked = Convert.ToInt32(dr("IsEnable")) = 1
         rdbOnlyForTest.Checked = Convert.ToInt32(dr("IsPublic")) = 2
@@ -299,7 +299,7 @@ Partial Public Class frmQuestion
         txt_jkuh.Text = Convert.ToString(dr("jkuh"))
         questionUniqueID = Convert.ToInt64(dr("jkuh"))
         qid = Convert.ToInt32(dr("roduc"))
-        lblQuestionCount.Text = CStr(RowCount + 1)
+        lblQuestionCount.Text = CStr(questionIndex + 1)
         EnableReadOnlyTextboxes()
         RadioButtonDisable()
         btnSave.Text = "Save"
@@ -352,9 +352,9 @@ Partial Public Class frmQuestion
             If sender Is btnFirst Then
                 MoveTo(0)
             ElseIf sender Is btnPrevious Then
-                MoveTo(RowCount - 1)
+                MoveTo(questionIndex - 1)
             ElseIf sender Is btnNext Then
-                MoveTo(RowCount + 1)
+                MoveTo(questionIndex + 1)
             ElseIf sender Is btnLast Then
                 MoveTo(CInt(lblQuestionTotalCount.Text) - 1)
             ElseIf sender Is cmbQuesCount Then
@@ -381,7 +381,7 @@ Partial Public Class frmQuestion
 
     Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
         Try
-            Dim dr As DataRow = dsFillterQuestions.Tables(cmbTopic.Text).Rows(RowCount Mod 10)
+            Dim dr As DataRow = dsFillterQuestions.Tables(cmbTopic.Text).Rows(questionIndex Mod 10)
             If Not (Convert.ToString(dr("UserID")) = CStr(originalUserID) Or pGroupOwnerID = originalUserID Or userTypeID = 0 Or userTypeID = 19) _
                 Or (Convert.ToString(dr("counter")) = "1" And userTypeID > 0 And userTypeID <> 19) Then
                 MsgBox("You do not have permission to remove this question", MsgBoxStyle.Information, GetMessageTitle)
@@ -390,7 +390,7 @@ Partial Public Class frmQuestion
                 Dim result As Object = WaitWindow.Show(AddressOf DeleteQuestion)
                 Control.CheckForIllegalCrossThreadCalls = True
                 MsgBox(result.ToString(), MsgBoxStyle.Information, GetMessageTitle)
-                If result.ToString() = "Question Deleted Successfully" Then ReloadQuestions(Math.Max(0, Math.Min(RowCount, GTQuesCount - 2)))
+                If result.ToString() = "Question Deleted Successfully" Then ReloadQuestions(Math.Max(0, Math.Min(questionIndex, GTQuesCount - 2)))
             End If
         Catch ex As Net.WebException
             MsgBox("Oops...!!! We are unable to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
@@ -408,8 +408,8 @@ Partial Public Class frmQuestion
     ''' </summary>
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Try
-            If btnSave.Text.ToLower = "save" Then RowCount = Math.Max(0, lblQcount - 1)
-            ReloadQuestions(RowCount)
+            If btnSave.Text.ToLower = "save" Then questionIndex = Math.Max(0, previousQuestionNo - 1)
+            ReloadQuestions(questionIndex)
         Catch ex As Exception
             Dim obj_Webservice As New VelriNix.WebService_Pagination
             obj_Webservice.InsertTAAppError(Me.Name, ex.Message, userID, "btnCancel_Click", collegeStreamID)

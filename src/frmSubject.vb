@@ -9,7 +9,7 @@ Public Class frmSubject
     Dim dtSubject As DataTable
     Dim isSuccess As Boolean = False
 
-    Dim sgs As DataSet = New DataSet
+    Dim dsSubject As DataSet = New DataSet
     Dim rowIndex As Integer
     Dim isUpdateEnable As Boolean = False
     Private section As Integer
@@ -292,13 +292,13 @@ Public Class frmSubject
         Try
             ' Removing the old table first lets the same DataTable be added again when dtSubject
             ' did not change.
-            sgs.Tables.Clear()
+            dsSubject.Tables.Clear()
             txtsubname.DataBindings.Clear()
-            sgs.Tables.Add(dtResult)
+            dsSubject.Tables.Add(dtResult)
             ' The name must match the data member passed to the BindingSource below.
-            sgs.Tables(0).TableName = "Subject"
+            dsSubject.Tables(0).TableName = "Subject"
             ' A new BindingSource each time, so Find and Item work on the newest list.
-            Me.combinding = New BindingSource(sgs, "Subject")
+            Me.combinding = New BindingSource(dsSubject, "Subject")
             ' Keeps the grid to the three designed columns; the hidden UserID and Counter columns
             ' feed the permission check.
             dgvSubject.AutoGenerateColumns = False

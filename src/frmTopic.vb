@@ -7,7 +7,7 @@ Public Class frmTopic
     Dim topicSource As BindingSource
     Dim dtTopic As DataTable
     Dim dtSubject As DataTable
-    Dim sgs As New DataSet
+    Dim dsSubjectTopic As New DataSet
     Dim isSuccess As Boolean = False
     Dim intSubjectID As Integer
     Dim isUpdateEnable As Boolean = False
@@ -94,19 +94,19 @@ Public Class frmTopic
     Private Sub FillDropDownLists()
         Try
             Dim myCol(1) As DataColumn
-            btnenable()
+            btnDisable()
             btn_addnew.Enabled = True
 
             ' Each call builds a new DataSet, so the freshly fetched dtSubject and dtTopic must be
             ' passed in. A DataTable that still belongs to an earlier DataSet cannot be added to
             ' another one.
-            sgs = New DataSet
-            sgs.Tables.Clear()
-            sgs.Tables.Add(dtSubject)
-            sgs.Tables(0).TableName = "Subject"
-            sgs.Tables.Add(dtTopic)
-            sgs.Tables(1).TableName = "Topic"
-            subjectSource = New BindingSource(sgs, sgs.Tables("Subject").TableName)
+            dsSubjectTopic = New DataSet
+            dsSubjectTopic.Tables.Clear()
+            dsSubjectTopic.Tables.Add(dtSubject)
+            dsSubjectTopic.Tables(0).TableName = "Subject"
+            dsSubjectTopic.Tables.Add(dtTopic)
+            dsSubjectTopic.Tables(1).TableName = "Topic"
+            subjectSource = New BindingSource(dsSubjectTopic, dsSubjectTopic.Tables("Subject").TableName)
 
             ' A property can be bound only once, so the old Text binding is removed before it is
             ' added again below.
@@ -114,11 +114,11 @@ Public Class frmTopic
                 txttopic.DataBindings.RemoveAt(0)
             End If
 
-            If sgs.Relations.IndexOf("relation1") < 0 Then
+            If dsSubjectTopic.Relations.IndexOf("relation1") < 0 Then
                 ' No constraints are created, so topics whose SubjectID has no subject row do not
                 ' break the load. Such topics are simply never listed.
-                Dim relation1 As New DataRelation("relation1", sgs.Tables("Subject").Columns("SubjectID"), sgs.Tables("Topic").Columns("SubjectID"), False)
-                sgs.Relations.Add(relation1)
+                Dim relation1 As New DataRelation("relation1", dsSubjectTopic.Tables("Subject").Columns("SubjectID"), dsSubjectTopic.Tables("Topic").Columns("SubjectID"), False)
+                dsSubjectTopic.Relations.Add(relation1)
             End If
 
             ' Binding through the relation limits the grid and the text box to the topics of the
@@ -131,8 +131,8 @@ Public Class frmTopic
                                                          txttopic.Text = ""
                                                          topicSource.Position = 0
                                                      End Sub
-            myCol(0) = sgs.Relations("relation1").ChildTable.Columns("SubjectID")
-            myCol(1) = sgs.Relations("relation1").ChildTable.Columns("TopicID")
+            myCol(0) = dsSubjectTopic.Relations("relation1").ChildTable.Columns("SubjectID")
+            myCol(1) = dsSubjectTopic.Relations("relation1").ChildTable.Columns("TopicID")
 
             cmb_subject.DisplayMember = "SubjectName"
             cmb_subject.ValueMember = "SubjectID"
@@ -170,7 +170,7 @@ Public Class frmTopic
     ''' <summary>
     ''' Cancel, Update and Save are disabled until Add New or Edit starts a change.
     ''' </summary>
-    Private Sub btnenable()
+    Private Sub btnDisable()
         btn_cancel.Enabled = False
         btn_update.Enabled = False
         btn_save.Enabled = False
@@ -242,9 +242,9 @@ Public Class frmTopic
                     ' The message shown is whatever the callback placed in e.Result.
                     MsgBox(WaitWindow.Show(AddressOf DeleteTopic).ToString, MsgBoxStyle.Information, GetMessageTitle)
                     If isSuccess Then
-                        sgs.Relations.Clear()
-                        sgs.Tables("Topic").Clear()
-                        sgs.Tables("Subject").Clear()
+                        dsSubjectTopic.Relations.Clear()
+                        dsSubjectTopic.Tables("Topic").Clear()
+                        dsSubjectTopic.Tables("Subject").Clear()
                         ' The combo and the text box are detached before FillDropDownLists rebinds
                         ' them to the new tables.
                         cmb_subject.DataSource = Nothing
@@ -289,8 +289,8 @@ Public Class frmTopic
                     btn_save.Enabled = False
                     btn_cancel.Enabled = False
                     btn_addnew.Enabled = True
-                    sgs.Tables("Topic").Clear()
-                    sgs.Tables("Subject").Clear()
+                    dsSubjectTopic.Tables("Topic").Clear()
+                    dsSubjectTopic.Tables("Subject").Clear()
                     cmb_subject.DataSource = Nothing
                     txttopic.DataBindings.Clear()
                     FillDropDownLists()
@@ -367,7 +367,7 @@ Public Class frmTopic
             Else
                 counter = 0
             End If
-            Dim objTopicENTs As New VelriNix.TopicENT
+            Dim objTopicENT As New VelriNix.TopicENT
             Dim lstEventActivityGroupENT As New List(Of VelriNix.EventActivityGroupENT)
             Dim objEventActivityGroupENT As New VelriNix.EventActivityGroupENT
 
@@ -375,18 +375,18 @@ Public Class frmTopic
             ' group list.
             objEventActivityGroupENT.GroupID = pgroupID
             lstEventActivityGroupENT.Add(objEventActivityGroupENT)
-            objTopicENTs.ListEventActivityGroups = lstEventActivityGroupENT.ToArray
+            objTopicENT.ListEventActivityGroups = lstEventActivityGroupENT.ToArray
 
-            objTopicENTs.Section = section
-            objTopicENTs.GroupID = pgroupID
-            objTopicENTs.CollegeID = collegeID
-            objTopicENTs.UserID = userID
-            objTopicENTs.Counter = counter
+            objTopicENT.Section = section
+            objTopicENT.GroupID = pgroupID
+            objTopicENT.CollegeID = collegeID
+            objTopicENT.UserID = userID
+            objTopicENT.Counter = counter
             ' With no subject selected, SelectedValue is Nothing and Convert.ToInt32 yields 0.
-            objTopicENTs.SubjectID = Convert.ToInt32(cmb_subject.SelectedValue)
-            objTopicENTs.TopicName = txttopic.Text.Trim
+            objTopicENT.SubjectID = Convert.ToInt32(cmb_subject.SelectedValue)
+            objTopicENT.TopicName = txttopic.Text.Trim
             Dim objserver As New VelriNix.WebService_Pagination
-            Dim result As Integer = objserver.InsertTopic(objTopicENTs, collegeStreamID, key)
+            Dim result As Integer = objserver.InsertTopic(objTopicENT, collegeStreamID, key)
             ' Only a positive result from the service counts as success.
             If result > 0 Then
                 isSuccess = True
@@ -410,14 +410,14 @@ Public Class frmTopic
             If topicSource.List.Count <> 0 Then
                 topicID = topicSource(topicSource.Position).item("TopicID")
             End If
-            Dim objTopicENTs As New VelriNix.TopicENT
-            objTopicENTs.SubjectID = Convert.ToInt32(cmb_subject.SelectedValue)
-            objTopicENTs.TopicID = topicID
-            objTopicENTs.Section = section
-            objTopicENTs.TopicName = txttopic.Text.Trim
-            objTopicENTs.GroupID = pgroupID
+            Dim objTopicENT As New VelriNix.TopicENT
+            objTopicENT.SubjectID = Convert.ToInt32(cmb_subject.SelectedValue)
+            objTopicENT.TopicID = topicID
+            objTopicENT.Section = section
+            objTopicENT.TopicName = txttopic.Text.Trim
+            objTopicENT.GroupID = pgroupID
             Dim objServer As New VelriNix.WebService_Pagination
-            result = objServer.UpdateTopic(objTopicENTs, collegeStreamID, key)
+            result = objServer.UpdateTopic(objTopicENT, collegeStreamID, key)
             If result > 0 Then
                 isSuccess = True
                 GetDataFromServer()
@@ -434,21 +434,21 @@ Public Class frmTopic
     Private Sub DeleteTopic(ByVal sender As Object, ByVal e As WaitWindowEventArgs)
         Try
             Dim result As Integer
-            Dim objTopicENTs As New VelriNix.TopicENT
+            Dim objTopicENT As New VelriNix.TopicENT
             ' This needs a current topic row. With no topics under the subject, the lookup fails
             ' and the Catch below throws it to btn_remove_Click.
-            objTopicENTs.SubjectID = Convert.ToInt32(topicSource(topicSource.Position).item("SubjectID"))
-            objTopicENTs.TopicID = CInt(topicSource(topicSource.Position).item("TopicID"))
-            objTopicENTs.CollegeID = collegeID
-            objTopicENTs.Section = section
-            objTopicENTs.UserID = userID
+            objTopicENT.SubjectID = Convert.ToInt32(topicSource(topicSource.Position).item("SubjectID"))
+            objTopicENT.TopicID = CInt(topicSource(topicSource.Position).item("TopicID"))
+            objTopicENT.CollegeID = collegeID
+            objTopicENT.Section = section
+            objTopicENT.UserID = userID
             ' This subject is saved before the call so btn_remove_Click can reselect it after the
             ' reload.
-            intSubjectID = objTopicENTs.SubjectID
-            objTopicENTs.GroupID = pgroupID
-            objTopicENTs.UserTypeID = userTypeID
+            intSubjectID = objTopicENT.SubjectID
+            objTopicENT.GroupID = pgroupID
+            objTopicENT.UserTypeID = userTypeID
             Dim objServer As New VelriNix.WebService_Pagination
-            result = If(objServer.DeleteTopic51(objTopicENTs, collegeStreamID, section, key), 1, 0)
+            result = If(objServer.DeleteTopic51(objTopicENT, collegeStreamID, section, key), 1, 0)
             If result = 1 Then
                 isSuccess = True
                 e.Result = "Topic Removed Successfully"

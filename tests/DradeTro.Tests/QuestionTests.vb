@@ -156,7 +156,7 @@ Public Class QuestionTests
         Assert.IsTrue(q.chkIsDemo.Checked)
         q.rdbAll.Checked = True
         q.cmbMarkTypes.SelectedIndex = 2
-        Assert.AreEqual({"1", "2"}, {q.lblQuestionTotalCount.Text, q.cmbMarks.Text})
+        Assert.AreEqual({"1", "2"}, {q.lblQuestionTotalCount.Text, q.txtMarks.Text})
         q.cmbMarkTypes.SelectedIndex = 1
         Assert.AreEqual("3", q.lblQuestionTotalCount.Text)
         q.btnNext.PerformClick()
@@ -292,7 +292,7 @@ Public Class QuestionTests
         q.btnAddNew.PerformClick()
         AddQuestionText("Marks?", "m")
         q.rdbA.Checked = True
-        q.cmbMarks.Text = "x"
+        q.txtMarks.Text = "x"
         q.btnSave.PerformClick()
         Assert.AreEqual("Oops...!!! Error occur. Please try again.", Ui.LastMessage)
         Dim stored = StandInService.StoredTable("AppErrors").Select("ObjectName = 'frmQuestion'").Select(Function(r) CStr(r("OperationType"))).ToList()
