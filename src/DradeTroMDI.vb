@@ -81,8 +81,7 @@ Public Class DradeTroMDI
                 Me.Text = GetHeaderText("Updates")
             End If
 
-            ' Declared As Object, so the property sets below are resolved at run time.
-            Dim child As Object = New frmQuestion()
+            Dim child As New frmQuestion()
             ' TopLevel must be False before the form is given a parent control, since a top-level
             ' form cannot be placed inside another control.
             child.FormBorderStyle = Windows.Forms.FormBorderStyle.None
@@ -277,10 +276,9 @@ Public Class DradeTroMDI
     End Sub
     Public Sub AddRemoveMenustrips()
         Try
-            Dim msAddRemove As New MenuStrip
             ' MenuStrip1 is a local in InitializeComponent, not a field, so it can only be reached
             ' by its control name inside flpMenuStrip.
-            msAddRemove = CType(flpMenuStrip.Controls("MenuStrip1"), MenuStrip)
+            Dim msAddRemove As MenuStrip = CType(flpMenuStrip.Controls("MenuStrip1"), MenuStrip)
             Dim cntMenus As Integer = msAddRemove.Items.Count
 
             ' Keeps the 7 designer items and removes the group items added before. The end bound is

@@ -48,7 +48,7 @@ Public Class FrmSetDateTime
         st.milliseconds = CShort(p_NewDate.Millisecond)
 
         'attempt to set the time
-        Dim bReturn As Boolean = SetLocalTime(st)
+        SetLocalTime(st)
 
     End Sub
 

@@ -114,14 +114,10 @@ Module common
     ''' AcceptChanges is skipped and dt is still returned.
     ''' </summary>
     Public Function GetModifiedTable(ByVal dt As DataTable) As DataTable
-        If (Not (dt) Is Nothing) Then
+        If dt IsNot Nothing Then
             Try
-                Dim i As Integer
-                Dim j As Integer
-                Dim k As Integer = (dt.Rows.Count - 1)
-                For i = 0 To k
-                    Dim m As Integer = (dt.Columns.Count - 1)
-                    For j = 0 To m
+                For i As Integer = 0 To dt.Rows.Count - 1
+                    For j As Integer = 0 To dt.Columns.Count - 1
                         If dt.Columns(j).DataType Is GetType(System.DateTime) Then
                             dt.Rows(i)(j) = GetStandardDateTime(Convert.ToDateTime(dt.Rows(i)(j)))
                         End If
@@ -240,12 +236,11 @@ Module common
             Dim fullPath As String = Application.StartupPath + "\" + "UserFiles"
             Dim abPath As String = "UserFiles"
             Dim name As String = System.IO.Path.GetFileNameWithoutExtension(fileName)
-            Dim savePath As String = fullPath
             Dim relativePath As String = abPath + "/" + name + IO.Path.GetExtension(fileName)
             Dim fullFilePath As String = fullPath + "/" + name + IO.Path.GetExtension(fileName)
 
-            If Not IO.Directory.Exists(savePath) Then
-                IO.Directory.CreateDirectory(savePath)
+            If Not IO.Directory.Exists(fullPath) Then
+                IO.Directory.CreateDirectory(fullPath)
             End If
 
             Dim ms As New IO.MemoryStream(fileBytes)
@@ -342,16 +337,14 @@ Module common
                                 filestream.Read(data, 0, CInt(filestream.Length))
                             End Using
 
-                            Dim pathString As String = imagepath
-
-                            If Not System.IO.Directory.Exists(pathString) Then
-                                System.IO.Directory.CreateDirectory(pathString)
+                            If Not System.IO.Directory.Exists(imagepath) Then
+                                System.IO.Directory.CreateDirectory(imagepath)
                             End If
 
                             imgNo = imgNo + 1
                             ' There is no separator before imgNo. For example, strFileName
                             ' "Tech_E_5_1_2_9" with imgNo 3 gives "Tech_E_5_1_2_93.png".
-                            Dim ImageFilepath As String = pathString & "\\" & strFileName & imgNo & "." & imageExtension
+                            Dim ImageFilepath As String = imagepath & "\\" & strFileName & imgNo & "." & imageExtension
                             Dim ms As New MemoryStream(data)
                             Dim objAdmin As New VelriNix.WebService_Pagination
                             ' The upload path and the rewritten src on the next lines are built

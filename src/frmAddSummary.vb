@@ -152,7 +152,6 @@ Public Class frmAddSummary
             dtSubject = ws.GetAllSubjectsByGroupID51(common.pgroupID, common.isDefaultGroup, common.collegeID, common.userID, common.isIndividual, section, common.collegeStreamID, common.key)
 
         Catch ex As Exception
-            Dim ws As New VelriNix.WebService_Pagination
             Throw
         End Try
     End Sub
@@ -225,7 +224,6 @@ Public Class frmAddSummary
             cmbTopic.ValueMember = "TopicID"
             cmbTopic.SelectedIndex = 0
         Catch ex As Exception
-            Dim ws As New VelriNix.WebService_Pagination
         End Try
     End Sub
 
@@ -475,7 +473,7 @@ Public Class frmAddSummary
                             RemoveAttributes(bodyNode.ChildNodes(rr).ChildNodes)
                         End If
                         ' The removal matches only this exact empty-paragraph markup.
-                        summaryHtml = summaryHtml & bodyNode.ChildNodes(rr).InnerHtml.ToString.Replace("<p><span>&nbsp;</span></p>", "")
+                        summaryHtml = summaryHtml & bodyNode.ChildNodes(rr).InnerHtml.Replace("<p><span>&nbsp;</span></p>", "")
                     End If
                 Next
 

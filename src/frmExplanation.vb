@@ -79,7 +79,7 @@ Public Class frmExplanation
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, common.GetMessageTitle)
         Catch ex As Exception
             Dim objAdmin As New VelriNix.WebService_Pagination
-            Dim result As Integer = objAdmin.InsertTAAppError(Me.Name, ex.Message, common.userID, "btnUpdate_Click", common.collegeStreamID)
+            objAdmin.InsertTAAppError(Me.Name, ex.Message, common.userID, "btnUpdate_Click", common.collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, common.GetMessageTitle)
         Finally
             Control.CheckForIllegalCrossThreadCalls = True
@@ -97,7 +97,7 @@ Public Class frmExplanation
             rtfContent.SaveFile(rtfFileName)
         Catch ex As Exception
             Dim objAdmin As New VelriNix.WebService_Pagination
-            Dim result As Integer = objAdmin.InsertTAAppError(Me.Name, ex.Message, common.userID, "SaveRTFFileName", common.collegeStreamID)
+            objAdmin.InsertTAAppError(Me.Name, ex.Message, common.userID, "SaveRTFFileName", common.collegeStreamID)
             Throw ex
         End Try
     End Sub
@@ -178,7 +178,7 @@ Public Class frmExplanation
                     convert = True
                 Catch ex As Exception
                     convert = False
-                    Dim result As Integer = ws.InsertTAAppError(Me.Name, ex.Message, common.userID, "UpdateExplanation", common.collegeStreamID)
+                    ws.InsertTAAppError(Me.Name, ex.Message, common.userID, "UpdateExplanation", common.collegeStreamID)
                     Throw
                 Finally
                     If MS_doc IsNot Nothing Then MS_doc.Close()
@@ -190,7 +190,7 @@ Public Class frmExplanation
                 document.Load(htmlpath + "\\" + strFileName + ".html")
                 ' Only the body's direct div children are stored.
                 Dim node As HtmlNode = document.DocumentNode.SelectSingleNode("/html/body")
-                Dim strContent As Object
+                Dim strContent As String
                 For i As Integer = 0 To node.ChildNodes.Count - 1
                     'Content from html file(within div tag) will get store in db
                     If node.ChildNodes(i).Name = "div" Then
@@ -200,8 +200,8 @@ Public Class frmExplanation
                         ' strContent builds up across divs, and each div triggers a save of
                         ' everything so far. With several divs, the last save holds all of them,
                         ' and isSuccess reflects only that last pair of calls.
-                        strContent = strContent & node.ChildNodes(i).InnerHtml.ToString.Replace("<p><span>&nbsp;</span></p>", "")
-                        explanationENT.HTMLExplanation = CStr(strContent)
+                        strContent = strContent & node.ChildNodes(i).InnerHtml.Replace("<p><span>&nbsp;</span></p>", "")
+                        explanationENT.HTMLExplanation = strContent
                         ' The HTML is saved only after the RTF save returns a positive value, and
                         ' both must be positive for success.
                         If ws.UpdateExplanation(explanationENT, common.collegeStreamID, common.key) > 0 Then
@@ -225,7 +225,7 @@ Public Class frmExplanation
                 isSuccess = True
             End If
             If isSuccess = False Then
-                Dim result As Integer = objAdmin.InsertTAAppError(Me.Name, ex.Message, common.userID, "UpdateExplanation", common.collegeStreamID)
+                objAdmin.InsertTAAppError(Me.Name, ex.Message, common.userID, "UpdateExplanation", common.collegeStreamID)
                 Throw
             End If
         Finally

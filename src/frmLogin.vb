@@ -29,8 +29,7 @@ Public Class frmLogin
                 Exit Sub
             End If
 
-            Dim ds As New DataSet
-            ds = WaitWindow.Show(AddressOf CheckAuthentication)
+            Dim ds As DataSet = WaitWindow.Show(AddressOf CheckAuthentication)
 
 
             If ds Is Nothing OrElse ds.Tables.Count = 0 Then

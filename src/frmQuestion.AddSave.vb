@@ -58,7 +58,7 @@ Partial Public Class frmQuestion
             txtNumericAnswerUpper.Text = ""
         Catch ex As Exception
             Dim obj_Webservice As New VelriNix.WebService_Pagination
-            Dim insertst As Integer = obj_Webservice.InsertTAAppError(Me.Name, ex.Message, userID, "ClearFields", collegeStreamID)
+            obj_Webservice.InsertTAAppError(Me.Name, ex.Message, userID, "ClearFields", collegeStreamID)
             MsgBox("Oops...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         End Try
     End Sub
@@ -141,7 +141,7 @@ Partial Public Class frmQuestion
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim obj_Webservice As New VelriNix.WebService_Pagination
-            Dim insertst As Integer = obj_Webservice.InsertTAAppError(Me.Name, ex.Message, userID, "btnAddNew_Click", collegeStreamID)
+            obj_Webservice.InsertTAAppError(Me.Name, ex.Message, userID, "btnAddNew_Click", collegeStreamID)
             MsgBox("Oops...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Finally
             Control.CheckForIllegalCrossThreadCalls = True
@@ -296,7 +296,7 @@ Partial Public Class frmQuestion
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim obj_Webservice As New VelriNix.WebService_Pagination
-            Dim insertst As Integer = obj_Webservice.InsertTAAppError(Me.Name, ex.Message, userID, "btnSave_Click", collegeStreamID)
+            obj_Webservice.InsertTAAppError(Me.Name, ex.Message, userID, "btnSave_Click", collegeStreamID)
             MsgBox("Oops...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Finally
             Control.CheckForIllegalCrossThreadCalls = True

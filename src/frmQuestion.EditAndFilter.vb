@@ -47,7 +47,7 @@ Partial Public Class frmQuestion
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim ws As New VelriNix.WebService_Pagination
-            Dim res As Integer = ws.InsertTAAppError(Me.Name, ex.Message, userID, "btnEdit_Click", collegeStreamID)
+            ws.InsertTAAppError(Me.Name, ex.Message, userID, "btnEdit_Click", collegeStreamID)
             MsgBox("Oops...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
 
         End Try
@@ -64,7 +64,7 @@ Partial Public Class frmQuestion
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim ws As New VelriNix.WebService_Pagination
-            Dim res As Integer = ws.InsertTAAppError(Me.Name, ex.Message, userID, "btnExplanation_Click", collegeStreamID)
+            ws.InsertTAAppError(Me.Name, ex.Message, userID, "btnExplanation_Click", collegeStreamID)
             MsgBox("Oops...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         End Try
 
@@ -106,7 +106,7 @@ Partial Public Class frmQuestion
 
         Catch ex As Exception
             Dim ws As New VelriNix.WebService_Pagination
-            Dim res As Integer = ws.InsertTAAppError(Me.Name, ex.Message, userID, "ShowExplanation", collegeStreamID)
+            ws.InsertTAAppError(Me.Name, ex.Message, userID, "ShowExplanation", collegeStreamID)
             ' The exception is rethrown so that btnExplanation_Click shows the message box.
             Throw
         Finally
@@ -133,7 +133,7 @@ Partial Public Class frmQuestion
 
         Catch ex As Exception
             Dim ws As New VelriNix.WebService_Pagination
-            Dim res As Integer = ws.InsertTAAppError(Me.Name, ex.Message, userID, "GetExplanation", collegeStreamID)
+            ws.InsertTAAppError(Me.Name, ex.Message, userID, "GetExplanation", collegeStreamID)
             Throw
         End Try
     End Sub
@@ -421,7 +421,7 @@ Partial Public Class frmQuestion
 
                     Dim xBodyNode As HtmlAgilityPack.HtmlNode = doc.DocumentNode.SelectSingleNode("/html/body")
 
-                    Dim body As Object = ""
+                    Dim body As String = ""
 
                     For k As Integer = 0 To xBodyNode.ChildNodes.Count - 1
                         If xBodyNode.ChildNodes(k).Name = "div" Then
@@ -433,7 +433,7 @@ Partial Public Class frmQuestion
 
                             ' The match is exact, so it removes only empty paragraphs that carry
                             ' no attributes at this point. Keep it after RemoveAttributes.
-                            Dim divHtml As String = xBodyNode.ChildNodes(k).InnerHtml.ToString().Replace("<p><span>&nbsp;</span></p>", "")
+                            Dim divHtml As String = xBodyNode.ChildNodes(k).InnerHtml.Replace("<p><span>&nbsp;</span></p>", "")
                             body = body & divHtml
 
                             If i = 0 Then
@@ -473,11 +473,10 @@ Partial Public Class frmQuestion
             Dim ws As New VelriNix.WebService_Pagination
             ws.Timeout = 2000000
 
-            Dim objnew As New VelriNix.QuestionENT
             ' The answer RTF and HTML are blanked in the payload sent to UpdateQuestion and are
             ' sent one by one through UpdateHtmlContent instead. The HTML is read into html1 to
             ' html5 first because the blanking is done on objnew.
-            objnew = question
+            Dim objnew As VelriNix.QuestionENT = question
             Dim html1 As String = question.HtmlAnswer1
             Dim html2 As String = question.HtmlAnswer2
             Dim html3 As String = question.HtmlAnswer3
@@ -505,7 +504,7 @@ Partial Public Class frmQuestion
             objQuestionContent.SubjectID = question.SubjectID
 
             objQuestionContent.QuestionUniqueID = question.QuestionUniqueID
-            Dim wsA As New VelriNix.WebService_Pagination
+            Dim wsContent As New VelriNix.WebService_Pagination
 
             objQuestionContent.RTFContent = rtfAnswer1.Rtf
             objQuestionContent.HtmlContent = html1
@@ -513,7 +512,7 @@ Partial Public Class frmQuestion
             ' and only the RTF, HTML and type change between calls.
             objQuestionContent.ContentType = 1
 
-            wsA.UpdateHtmlContent(objQuestionContent, collegeStreamID, key)
+            wsContent.UpdateHtmlContent(objQuestionContent, collegeStreamID, key)
             '''''''end
 
             'update html format question content for answer2 start
@@ -521,9 +520,7 @@ Partial Public Class frmQuestion
             objQuestionContent.HtmlContent = html2
             objQuestionContent.ContentType = 2
 
-            Dim wsB As New VelriNix.WebService_Pagination
-
-            wsB.UpdateHtmlContent(objQuestionContent, collegeStreamID, key)
+            wsContent.UpdateHtmlContent(objQuestionContent, collegeStreamID, key)
             ''''''''''''''''end
 
             'update html format question content for answer3 start
@@ -531,9 +528,7 @@ Partial Public Class frmQuestion
             objQuestionContent.HtmlContent = html3
             objQuestionContent.ContentType = 3
 
-            Dim wsC As New VelriNix.WebService_Pagination
-
-            wsC.UpdateHtmlContent(objQuestionContent, collegeStreamID, key)
+            wsContent.UpdateHtmlContent(objQuestionContent, collegeStreamID, key)
             ''''''''''''''''end
 
             'update html format question content for answer4 start
@@ -541,9 +536,7 @@ Partial Public Class frmQuestion
             objQuestionContent.HtmlContent = html4
             objQuestionContent.ContentType = 4
 
-            Dim wsD As New VelriNix.WebService_Pagination
-
-            wsD.UpdateHtmlContent(objQuestionContent, collegeStreamID, key)
+            wsContent.UpdateHtmlContent(objQuestionContent, collegeStreamID, key)
             ''''''''''''''''end
             If chkIsFifth.Checked = True Then
                 'update html format question content for answer5 start
@@ -551,9 +544,7 @@ Partial Public Class frmQuestion
                 objQuestionContent.HtmlContent = html5
                 objQuestionContent.ContentType = 5
 
-                Dim wsE As New VelriNix.WebService_Pagination
-
-                wsE.UpdateHtmlContent(objQuestionContent, collegeStreamID, key)
+                wsContent.UpdateHtmlContent(objQuestionContent, collegeStreamID, key)
                 ''''''''''''''''end
 
             End If
@@ -570,7 +561,7 @@ Partial Public Class frmQuestion
         Catch ex As Exception
             ' On failure the error is logged and e.Result is left unset.
             Dim ws As New VelriNix.WebService_Pagination
-            Dim res As Integer = ws.InsertTAAppError(Me.Name, ex.Message, userID, "UpdateQuestion", collegeStreamID)
+            ws.InsertTAAppError(Me.Name, ex.Message, userID, "UpdateQuestion", collegeStreamID)
         Finally
             wordApplication.Quit(Missing.Value, Missing.Value, Missing.Value)
 
@@ -588,9 +579,8 @@ Partial Public Class frmQuestion
             If dsFillterQuestions IsNot Nothing And dsQuestions IsNot Nothing AndAlso dsQuestions.Tables.Count > 0 _
                         AndAlso dsQuestions.Tables(cmbTopic.Text) IsNot Nothing Then
 
-                Dim dtFilter As New DataTable
-                Dim dt As New DataTable
-                dt = dsQuestions.Tables(cmbTopic.Text)
+                Dim dtFilter As DataTable
+                Dim dt As DataTable = dsQuestions.Tables(cmbTopic.Text)
                 ' The filtered table for the topic is rebuilt from dsQuestions. It is added back
                 ' only when the filter matches at least one row.
                 If dsFillterQuestions.Tables.Contains(cmbTopic.Text) Then dsFillterQuestions.Tables.Remove(cmbTopic.Text)
@@ -689,7 +679,7 @@ Partial Public Class frmQuestion
 
         Catch ex As Exception
             Dim ws As New VelriNix.WebService_Pagination
-            Dim res As Integer = ws.InsertTAAppError(Me.Name, ex.Message, userID, "GetFilterQuestionData", collegeStreamID)
+            ws.InsertTAAppError(Me.Name, ex.Message, userID, "GetFilterQuestionData", collegeStreamID)
 
             Throw
 

@@ -215,7 +215,7 @@ Partial Public Class frmQuestion
 
                     Dim htmlDocNode As HtmlNode
                     htmlDocNode = htmlDoc.DocumentNode.SelectSingleNode("/html/body")
-                    Dim sb As Object = ""
+                    Dim sb As String = ""
 
                     Dim cnt As Integer
                     For cnt = 0 To htmlDocNode.ChildNodes.Count - 1
@@ -226,7 +226,7 @@ Partial Public Class frmQuestion
 
                             ' sb gathers the HTML of every div of the body. Empty paragraphs of
                             ' the form <p><span>&nbsp;</span></p> are removed first.
-                            sb = sb & htmlDocNode.ChildNodes.Item(cnt).InnerHtml.ToString.Replace("<p><span>&nbsp;</span></p>", "")
+                            sb = sb & htmlDocNode.ChildNodes.Item(cnt).InnerHtml.Replace("<p><span>&nbsp;</span></p>", "")
                             If iCnt = 0 Then
                                 q = sb
                             ElseIf iCnt = 1 Then
@@ -277,41 +277,35 @@ Partial Public Class frmQuestion
                 objQuestionContent.TopicID = objQuestionENT.TopicID
                 objQuestionContent.SubjectID = objQuestionENT.SubjectID
                 objQuestionContent.QuestionUniqueID = Me.questionUniqueID
-                Dim ws1 As VelriNix.WebService_Pagination = New VelriNix.WebService_Pagination()
+                Dim wsContent As New VelriNix.WebService_Pagination()
                 objQuestionContent.RTFContent = rtfAnswer1.Rtf
                 objQuestionContent.HtmlContent = a1
                 objQuestionContent.ContentType = 1
-                ws1.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
-                Dim ws2 As VelriNix.WebService_Pagination = New VelriNix.WebService_Pagination()
+                wsContent.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
                 objQuestionContent.RTFContent = rtfAnswer2.Rtf
                 objQuestionContent.HtmlContent = a2
                 objQuestionContent.ContentType = 2
-                ws2.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
-                Dim ws3 As VelriNix.WebService_Pagination = New VelriNix.WebService_Pagination()
+                wsContent.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
                 objQuestionContent.RTFContent = rtfAnswer3.Rtf
                 objQuestionContent.HtmlContent = a3
                 objQuestionContent.ContentType = 3
-                ws3.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
-                Dim ws4 As VelriNix.WebService_Pagination = New VelriNix.WebService_Pagination()
+                wsContent.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
                 objQuestionContent.RTFContent = rtfAnswer4.Rtf
                 objQuestionContent.HtmlContent = a4
                 objQuestionContent.ContentType = 4
-                ws4.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
+                wsContent.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
                 If chkIsFifth.Checked Then
-                    Dim ws5 As VelriNix.WebService_Pagination = New VelriNix.WebService_Pagination()
                     objQuestionContent.RTFContent = rtfAnswer5.Rtf
                     objQuestionContent.HtmlContent = a5
                     objQuestionContent.ContentType = 5
-                    ws5.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
+                    wsContent.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
                 End If
 
             End If
 
-            Dim ws7 As VelriNix.WebService_Pagination = New VelriNix.WebService_Pagination()
-            ws7.Timeout = 2000000
             ' The refetch runs even when the insert returned no row. In that case questionUniqueID
             ' is still the 0 set at the start.
-            dt = ws7.GetQuestionByID(objQuestionENT.SubjectID, objQuestionENT.TopicID, questionUniqueID, objQuestionENT.Section, common.collegeStreamID)
+            dt = ws.GetQuestionByID(objQuestionENT.SubjectID, objQuestionENT.TopicID, questionUniqueID, objQuestionENT.Section, common.collegeStreamID)
             ' This check is turned off while controls are written below, and the Finally sets it
             ' back to True.
             Control.CheckForIllegalCrossThreadCalls = False
@@ -323,9 +317,7 @@ Partial Public Class frmQuestion
 
 
                     dt.TableName = cmbTopic.Text
-                    Dim dtclone As DataTable
-                    dtclone = New DataTable()
-                    dtclone = dt.Copy
+                    Dim dtclone As DataTable = dt.Copy
 
                     dsQuestions.Tables.Add(dtclone)
                     dsFillterQuestions.Tables.Add(dt)
@@ -415,7 +407,7 @@ Partial Public Class frmQuestion
             Dim ws As VelriNix.WebService_Pagination = New VelriNix.WebService_Pagination
             ' The error is logged through the service and then rethrown, so the caller still sees
             ' it and the Finally still runs.
-            Dim result As Integer = ws.InsertTAAppError(Me.Name, ex.Message, common.userID, "InsertQuestion", common.collegeStreamID)
+            ws.InsertTAAppError(Me.Name, ex.Message, common.userID, "InsertQuestion", common.collegeStreamID)
             Throw
         Finally
             ' Word quits before the working folders are deleted. The folders are removed on
@@ -478,7 +470,7 @@ Partial Public Class frmQuestion
 
         Catch ex As Exception
             Dim ws As VelriNix.WebService_Pagination = New VelriNix.WebService_Pagination
-            Dim result As Integer = ws.InsertTAAppError(Me.Name, ex.Message, common.userID, "DeleteQuestion", common.collegeStreamID)
+            ws.InsertTAAppError(Me.Name, ex.Message, common.userID, "DeleteQuestion", common.collegeStreamID)
             Throw
         End Try
     End Sub

@@ -111,7 +111,6 @@ Partial Public Class frmQuestion
         Try
             Dim obj As New VelriNix.WebService_Pagination()
             dtSubject = obj.GetAllSubjectsByGroupID51(pgroupID, isDefaultGroup, collegeID, userID, isIndividual, section, collegeStreamID, key)
-            obj = New VelriNix.WebService_Pagination()
             ' This timeout is in milliseconds: 2,000,000 ms is about 33 minutes. It applies only
             ' to the marks call; the subject call above keeps the default.
             obj.Timeout = 2000000
@@ -128,7 +127,6 @@ Partial Public Class frmQuestion
     Private Sub FillSubject()
         Try
             dsSubject = New DataSet
-            dsSubject.Tables.Clear()
             ' Clone copies only the schema, so the placeholder row with ID 0 is added first.
             ' ImportRow then copies each real subject with its values.
             Dim dtSubject1 As DataTable = dtSubject.Clone()

@@ -53,7 +53,7 @@ Public Class frmSubject
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "btnSaveUpdate_Click", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "btnSaveUpdate_Click", collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Finally
             Control.CheckForIllegalCrossThreadCalls = True
@@ -76,7 +76,7 @@ Public Class frmSubject
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "btn_cancel_Click", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "btn_cancel_Click", collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         End Try
     End Sub
@@ -84,7 +84,7 @@ Public Class frmSubject
     Private Sub btn_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_save.Click
         Try
             ' The text is trimmed first, so a name made only of spaces counts as empty.
-            If Trim(Len(txtsubname.Text.Trim)) = 0 Then
+            If Len(txtsubname.Text.Trim) = 0 Then
                 MsgBox("Enter subject name", MsgBoxStyle.Information, GetMessageTitle)
                 txtsubname.Focus()
                 Exit Sub
@@ -108,7 +108,7 @@ Public Class frmSubject
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "btn_save_Click", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "btn_save_Click", collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Finally
             Control.CheckForIllegalCrossThreadCalls = True
@@ -117,7 +117,7 @@ Public Class frmSubject
 
     Private Sub btn_update_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_update.Click
         Try
-            If Trim(txtsubname.Text.Trim).Length = 0 Then
+            If txtsubname.Text.Trim.Length = 0 Then
                 MsgBox("Please enter subject name", MsgBoxStyle.Information, GetMessageTitle)
                 txtsubname.Focus()
                 Exit Sub
@@ -142,7 +142,7 @@ Public Class frmSubject
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "btn_update_Click", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "btn_update_Click", collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Finally
             Control.CheckForIllegalCrossThreadCalls = True
@@ -172,7 +172,7 @@ Public Class frmSubject
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "btn_remove_Click", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "btn_remove_Click", collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         End Try
     End Sub
@@ -210,14 +210,13 @@ Public Class frmSubject
             If objWS.InsertSubject(objEnt, collegeStreamID, key) > 0 Then
                 isSuccess = True
                 e.Result = "New Subject Added Successfully"
-                objWS = New WebService_Pagination
                 dtSubject = objWS.GetAllSubjectsByGroupID51(pgroupID, isDefaultGroup, collegeID, userID, isIndividual, section, collegeStreamID, key)
             Else
                 e.Result = "Error occured"
             End If
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "InsertSubject", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "InsertSubject", collegeStreamID)
             ' Logs, then rethrows, so the failure is not swallowed here.
             Throw
         End Try
@@ -237,14 +236,13 @@ Public Class frmSubject
             If objWS.UpdateSubject(objEnt, collegeStreamID, key) > 0 Then
                 isSuccess = True
                 e.Result = "Subject name updated successfully"
-                objWS = New WebService_Pagination
                 dtSubject = objWS.GetAllSubjectsByGroupID51(pgroupID, isDefaultGroup, collegeID, userID, isIndividual, section, collegeStreamID, key)
             Else
                 e.Result = "Error occured"
             End If
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "UpdateSubject", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "UpdateSubject", collegeStreamID)
             Throw
         End Try
     End Sub
@@ -257,14 +255,13 @@ Public Class frmSubject
             If objWS.DeleteSubject(combinding.Item(rowIndex).Item("SubjectID"), collegeStreamID, section, userID, pgroupID, userTypeID, key) = 1 Then
                 isSuccess = True
                 e.Result = "Subject Deleted Successfully"
-                objWS = New WebService_Pagination
                 dtSubject = objWS.GetAllSubjectsByGroupID51(pgroupID, isDefaultGroup, collegeID, userID, isIndividual, section, collegeStreamID, key)
             Else
                 e.Result = "Error occured"
             End If
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "DeleteSubject", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "DeleteSubject", collegeStreamID)
             Throw
         End Try
     End Sub
@@ -280,7 +277,7 @@ Public Class frmSubject
             End If
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "GetSubjectData", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "GetSubjectData", collegeStreamID)
             Throw
         End Try
     End Sub
@@ -308,7 +305,7 @@ Public Class frmSubject
             cCounter.DataPropertyName = "Counter"
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "FillSubject", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "FillSubject", collegeStreamID)
             Throw
         End Try
     End Sub
@@ -347,7 +344,7 @@ Public Class frmSubject
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "dgvSubject_CellContentClick", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "dgvSubject_CellContentClick", collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         End Try
     End Sub
@@ -370,7 +367,7 @@ Public Class frmSubject
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "rdbGeneralAptitude_CheckedChanged", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "rdbGeneralAptitude_CheckedChanged", collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         End Try
     End Sub
@@ -391,7 +388,7 @@ Public Class frmSubject
             MsgBox("Ohh...!!! Its taking very long time to process your request. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         Catch ex As Exception
             Dim objError As WebService_Pagination = New WebService_Pagination
-            Dim vResult As Integer = objError.InsertTAAppError(Me.Name, ex.Message, userID, "rdbStreamName_CheckedChanged", collegeStreamID)
+            objError.InsertTAAppError(Me.Name, ex.Message, userID, "rdbStreamName_CheckedChanged", collegeStreamID)
             MsgBox("Opps...!!! Error occur. Please try again.", MsgBoxStyle.Information, GetMessageTitle)
         End Try
     End Sub

@@ -78,7 +78,6 @@ Public Class frmTopic
             ' The subject and topic calls take section and isIndividual in different positions, so
             ' keep each argument list as it stands.
             dtSubject = objServer.GetAllSubjectsByGroupID51(pgroupID, isDefaultGroup, collegeID, userID, isIndividual, section, collegeStreamID, key)
-            objServer = New VelriNix.WebService_Pagination
             dtTopic = objServer.GetAllTopicsByGroupID51(pgroupID, isDefaultGroup, collegeID, userID, section, isIndividual, collegeStreamID, key)
         Catch ex As Exception
             Dim objServer As New VelriNix.WebService_Pagination
@@ -93,7 +92,6 @@ Public Class frmTopic
     ''' </summary>
     Private Sub FillDropDownLists()
         Try
-            Dim myCol(1) As DataColumn
             btnDisable()
             btn_addnew.Enabled = True
 
@@ -101,7 +99,6 @@ Public Class frmTopic
             ' passed in. A DataTable that still belongs to an earlier DataSet cannot be added to
             ' another one.
             dsSubjectTopic = New DataSet
-            dsSubjectTopic.Tables.Clear()
             dsSubjectTopic.Tables.Add(dtSubject)
             dsSubjectTopic.Tables(0).TableName = "Subject"
             dsSubjectTopic.Tables.Add(dtTopic)
@@ -131,8 +128,6 @@ Public Class frmTopic
                                                          txttopic.Text = ""
                                                          topicSource.Position = 0
                                                      End Sub
-            myCol(0) = dsSubjectTopic.Relations("relation1").ChildTable.Columns("SubjectID")
-            myCol(1) = dsSubjectTopic.Relations("relation1").ChildTable.Columns("TopicID")
 
             cmb_subject.DisplayMember = "SubjectName"
             cmb_subject.ValueMember = "SubjectID"
@@ -174,7 +169,6 @@ Public Class frmTopic
         btn_cancel.Enabled = False
         btn_update.Enabled = False
         btn_save.Enabled = False
-        btn_cancel.Enabled = False
     End Sub
 
     ''' <summary>
@@ -426,7 +420,6 @@ Public Class frmTopic
                 e.Result = "Error occured"
             End If
         Catch ex As Exception
-            Dim objServer As New VelriNix.WebService_Pagination
             Throw
         End Try
     End Sub
@@ -459,7 +452,6 @@ Public Class frmTopic
                 e.Result = "Error Occured"
             End If
         Catch ex As Exception
-            Dim objServer As New VelriNix.WebService_Pagination
             Throw
         End Try
     End Sub
