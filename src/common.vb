@@ -167,12 +167,12 @@ Module common
             Dim theBitmap As New Bitmap(127, 149)
             Dim img As Image
             img = Image.FromFile(CheckFileExistAndWriteFile(fileName))
-            Dim ss As New Bitmap(img)
+            Dim sourceBitmap As New Bitmap(img)
             Dim g As Graphics
             g = Graphics.FromImage(theBitmap)
-            g.DrawImage(ss, 0, 0, theBitmap.Width + 1, theBitmap.Height + 1)
+            g.DrawImage(sourceBitmap, 0, 0, theBitmap.Width + 1, theBitmap.Height + 1)
             g.Dispose()
-            ss.Dispose()
+            sourceBitmap.Dispose()
             img.Dispose()
             Return theBitmap
         Catch ex As Exception

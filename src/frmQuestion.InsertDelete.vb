@@ -112,13 +112,13 @@ Partial Public Class frmQuestion
             objQuestionENT.Mark = txtMarks.Text
             Dim fileNamePrefix As String = ""
             Dim content As String = ""
-            Dim q As String = ""
-            Dim a1 As String = ""
-            Dim a2 As String = ""
-            Dim a3 As String = ""
-            Dim a4 As String = ""
-            Dim a5 As String = ""
-            Dim p As String = ""
+            Dim htmlQuestion As String = ""
+            Dim html1 As String = ""
+            Dim html2 As String = ""
+            Dim html3 As String = ""
+            Dim html4 As String = ""
+            Dim html5 As String = ""
+            Dim htmlParagraph As String = ""
             ' Seven passes over the rich-text parts: 0 is the question, 1 to 5 are the answers and
             ' 6 is the paragraph. When a part is skipped, content and fileNamePrefix keep the
             ' previous pass's values, so that part is converted again under a new name. Its HTML is
@@ -228,24 +228,24 @@ Partial Public Class frmQuestion
                             ' the form <p><span>&nbsp;</span></p> are removed first.
                             sb = sb & htmlDocNode.ChildNodes.Item(cnt).InnerHtml.Replace("<p><span>&nbsp;</span></p>", "")
                             If iCnt = 0 Then
-                                q = sb
+                                htmlQuestion = sb
                             ElseIf iCnt = 1 Then
-                                a1 = sb
+                                html1 = sb
                             ElseIf iCnt = 2 Then
-                                a2 = sb
+                                html2 = sb
                             ElseIf iCnt = 3 Then
-                                a3 = sb
+                                html3 = sb
                             ElseIf iCnt = 4 Then
-                                a4 = sb
+                                html4 = sb
                             ElseIf iCnt = 5 Then
                                 If chkIsFifth.Checked Then
 
-                                    a5 = sb
+                                    html5 = sb
                                 End If
                             End If
                             If iCnt = 6 Then
                                 If chkisCDQ.Checked Then
-                                    p = sb
+                                    htmlParagraph = sb
                                 End If
                             End If
                         Else
@@ -256,8 +256,8 @@ Partial Public Class frmQuestion
                 End If
             Next
             ' Only the question HTML and the paragraph HTML travel with the insert.
-            objQuestionENT.HtmlQuestion = q
-            objQuestionENT.parahtmlFormat = p
+            objQuestionENT.HtmlQuestion = htmlQuestion
+            objQuestionENT.parahtmlFormat = htmlParagraph
             'add for data integrity
             objQuestionENT.Answer1 = ""
             objQuestionENT.Answer2 = ""
@@ -279,24 +279,24 @@ Partial Public Class frmQuestion
                 objQuestionContent.QuestionUniqueID = Me.questionUniqueID
                 Dim wsContent As New VelriNix.WebService_Pagination()
                 objQuestionContent.RTFContent = rtfAnswer1.Rtf
-                objQuestionContent.HtmlContent = a1
+                objQuestionContent.HtmlContent = html1
                 objQuestionContent.ContentType = 1
                 wsContent.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
                 objQuestionContent.RTFContent = rtfAnswer2.Rtf
-                objQuestionContent.HtmlContent = a2
+                objQuestionContent.HtmlContent = html2
                 objQuestionContent.ContentType = 2
                 wsContent.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
                 objQuestionContent.RTFContent = rtfAnswer3.Rtf
-                objQuestionContent.HtmlContent = a3
+                objQuestionContent.HtmlContent = html3
                 objQuestionContent.ContentType = 3
                 wsContent.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
                 objQuestionContent.RTFContent = rtfAnswer4.Rtf
-                objQuestionContent.HtmlContent = a4
+                objQuestionContent.HtmlContent = html4
                 objQuestionContent.ContentType = 4
                 wsContent.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
                 If chkIsFifth.Checked Then
                     objQuestionContent.RTFContent = rtfAnswer5.Rtf
-                    objQuestionContent.HtmlContent = a5
+                    objQuestionContent.HtmlContent = html5
                     objQuestionContent.ContentType = 5
                     wsContent.UpdateHtmlContent(objQuestionContent, common.collegeStreamID, "")
                 End If

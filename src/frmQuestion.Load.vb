@@ -129,16 +129,16 @@ Partial Public Class frmQuestion
             dsSubject = New DataSet
             ' Clone copies only the schema, so the placeholder row with ID 0 is added first.
             ' ImportRow then copies each real subject with its values.
-            Dim dtSubject1 As DataTable = dtSubject.Clone()
-            dtSubject1.TableName = "Subject"
-            Dim drow As DataRow = dtSubject1.NewRow()
+            Dim dtSubjectList As DataTable = dtSubject.Clone()
+            dtSubjectList.TableName = "Subject"
+            Dim drow As DataRow = dtSubjectList.NewRow()
             drow.Item("SubjectID") = 0
             drow.Item("SubjectName") = ".......Select Subject........"
-            dtSubject1.Rows.Add(drow)
+            dtSubjectList.Rows.Add(drow)
             For Each row As DataRow In dtSubject.Rows
-                dtSubject1.ImportRow(row)
+                dtSubjectList.ImportRow(row)
             Next
-            dsSubject.Tables.Add(dtSubject1)
+            dsSubject.Tables.Add(dtSubjectList)
             combinding = New BindingSource(dsSubject, "Subject")
             ' With ascending IDs, the ID 0 placeholder leads the list when every real ID is
             ' greater.
