@@ -52,7 +52,7 @@ Public Class FrmSetDateTime
 
     End Sub
 
-    Private Sub BtnSave_Click(ByVal sender As System.Object, _
+    Private Sub btnSetSystemDateTime_Click(ByVal sender As System.Object, _
 ByVal e As System.EventArgs) Handles btnSetSystemDateTime.Click
 
         Dim newDate As DateTime

@@ -263,7 +263,7 @@ Module common
         End Set
     End Property
 
-    Public Function IsDecimal(ByVal KeyChar As Char, ByVal value As String) As Boolean
+    Public Function IsInvalidDecimalKey(ByVal KeyChar As Char, ByVal value As String) As Boolean
         ' Returns True for a second "." and for any non-number except the character whose hash
         ' code is 524296. Char.IsNumber accepts any Unicode number, not only 0-9.
         If KeyChar = "." Then
@@ -279,7 +279,7 @@ Module common
         End If
     End Function
 
-    Public Function IsCheckNumeric(ByVal KeyChar As Char) As Boolean
+    Public Function IsInvalidNumericKey(ByVal KeyChar As Char) As Boolean
         If (Not Char.IsNumber(KeyChar) And Not KeyChar.GetHashCode = 524296) Then
             Return True
         Else

@@ -316,7 +316,7 @@ Partial Public Class frmQuestion
 #Region "Handlers"
     Private Sub Keypad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B0.Click, B1.Click, B2.Click, B3.Click, B4.Click, B5.Click, B6.Click, B7.Click, B8.Click, B9.Click, pt.Click
         Dim key As Char = CType(sender, Button).Text.Chars(0)
-        If Not IsDecimal(key, txtNumericAnswer.Text) Then txtNumericAnswer.SelectedText = key
+        If Not IsInvalidDecimalKey(key, txtNumericAnswer.Text) Then txtNumericAnswer.SelectedText = key
     End Sub
 
     Private Sub minus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles minus.Click

@@ -46,8 +46,8 @@ Public Class CommonTests
 
     <Test> Public Sub NumericBoxesRefuseAllButDigitsBackspaceAndOneDot()
         ' True means the key is refused.
-        Assert.AreEqual({False, False, True, True}, {common.IsCheckNumeric("7"c), common.IsCheckNumeric(ControlChars.Back), common.IsCheckNumeric("a"c), common.IsCheckNumeric("."c)})
-        Assert.AreEqual({False, False, False, True, True}, {common.IsDecimal("7"c, "1"), common.IsDecimal(ControlChars.Back, "1."), common.IsDecimal("."c, "1"), common.IsDecimal("."c, "1."), common.IsDecimal("a"c, "1")})
+        Assert.AreEqual({False, False, True, True}, {common.IsInvalidNumericKey("7"c), common.IsInvalidNumericKey(ControlChars.Back), common.IsInvalidNumericKey("a"c), common.IsInvalidNumericKey("."c)})
+        Assert.AreEqual({False, False, False, True, True}, {common.IsInvalidDecimalKey("7"c, "1"), common.IsInvalidDecimalKey(ControlChars.Back, "1."), common.IsInvalidDecimalKey("."c, "1"), common.IsInvalidDecimalKey("."c, "1."), common.IsInvalidDecimalKey("a"c, "1")})
     End Sub
 
     <Test> Public Sub AnUploadedPhotoIsShownFromUserFiles()
